@@ -33,7 +33,7 @@ Public Class DatumsBereich
                     tbx.SelectAll()
                 End If
             Case 4
-                If Integer.TryParse(Left(s, 2), tag) AndAlso Integer.TryParse(Mid(s, 3, 2), monat) Then
+                If Integer.TryParse(Strings.Left(s, 2), tag) AndAlso Integer.TryParse(Mid(s, 3, 2), monat) Then
                     tbx.Text = jahr.ToString("0000") + "/" + monat.ToString("00") + "/" + tag.ToString("00")
                     e.Cancel = False
                 Else
@@ -41,7 +41,7 @@ Public Class DatumsBereich
                     tbx.SelectAll()
                 End If
             Case 6
-                If Integer.TryParse(Left(s, 2), tag) AndAlso
+                If Integer.TryParse(Strings.Left(s, 2), tag) AndAlso
                     Integer.TryParse(Mid(s, 3, 2), monat) AndAlso
                     Integer.TryParse(Mid(s, 5, 2), jahr) Then
                     ' Two-digit years always map to 20xx, so "050324" becomes 2024/03/05.

@@ -32,7 +32,7 @@ Public Class ERezepteUebersicht
                             Rezepte.Add(rezept)
                             Dim mname As String = ""
                             ' Trade names are joined with a bare comma, e.g. "A,B".
-                            For Each rez In rezept.verordnungen
+                            For Each rez As REZ2.verordnung In rezept.verordnungen
                                 If mname <> "" Then
                                     mname += ","
                                 End If
@@ -62,7 +62,7 @@ Public Class ERezepteUebersicht
             ListItem.SubItems.Add(Rezepte(i).rezId)
             Try
                 Dim mname As String = ""
-                For Each rez In Rezepte(i).verordnungen
+                For Each rez As REZ2.verordnung In Rezepte(i).verordnungen
                     If mname <> "" Then
                         mname += ","
                     End If

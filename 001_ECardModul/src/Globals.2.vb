@@ -6,8 +6,6 @@ Partial Module Globals
 
 #Region "Deklarationen"
 
-    Declare Function GetWindowText Lib "user32" Alias "GetWindowTextA" (ByVal hwnd As Integer, ByVal lpString As String, ByVal cch As Integer) As Integer
-    Declare Function PostMessage Lib "user32" Alias "PostMessageA" (ByVal hwnd As Integer, ByVal wMsg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
 
 #End Region
 
@@ -17,7 +15,7 @@ Partial Module Globals
     ''' The adapter and the SQL text travel inside the DataSet so CloseRecordset can dispose both.
     ''' Returns Nothing when the query fails, so callers must check.
     ''' </summary>
-    Public Function OpenRecordset(ByRef db As OleDbConnection, ByVal s As String, ByVal options As Integer) As DataSet
+    Public Function OpenRecordset(ByRef db As OleDbConnection, ByVal s As String, Optional ByVal options As Integer = 0) As DataSet
         Dim rs As OleDbDataAdapter
         Dim ds As DataSet
 
@@ -471,7 +469,7 @@ Try_Again:
         ' Splits at whichever of space or tab comes first and strips blanks before the parameter,
         ' so "EURO \tATS" gives "EURO" and "ATS". A leading separator yields an empty command.
         pos1 = InStr(kommando, " ")
-        pos2 = InStr(kommando, Chr$(9))
+        pos2 = InStr(kommando, Chr(9))
         If pos1 > 0 Or pos2 > 0 Then
             If pos1 <= 0 Then
                 pos = pos2
@@ -482,7 +480,7 @@ Try_Again:
             End If
             befehl = Left$(kommando, pos - 1)
             parm = Mid$(kommando, pos + 1)
-            Do While Left$(parm, 1) = Chr$(9) Or Left$(parm, 1) = Chr$(32)
+            Do While Left$(parm, 1) = Chr(9) Or Left$(parm, 1) = Chr(32)
                 ' blanks und tabs im zweiten teil eliminieren
                 parm = Mid$(parm, 2)
             Loop

@@ -14,7 +14,7 @@ Partial Module Globals
     ''' Stores one consultation row keyed by konsultationsid and replaces any earlier row with the
     ''' same id. A failure is logged and rolled back, and the caller is not told.
     ''' </summary>
-    Public Sub KonsultationSpeichern(patnr As Integer, kassenr As Integer, ByRef kons As ECardModul.KSE.konsultationsdaten)
+    Public Sub KonsultationSpeichern(patnr As Integer, kassenr As Integer, ByRef kons As Global.ECardModul.KSE.konsultationsdaten)
         Dim transaction As OleDb.OleDbTransaction = Nothing
         Dim success As Boolean = False
         Dim sQuery As String = ""
@@ -168,7 +168,7 @@ Partial Module Globals
     ''' Stores an e-prescription as a consultation row. Its rezId is the konsultationsid, so saving
     ''' the same prescription again replaces its row.
     ''' </summary>
-    Public Sub KonsultationSpeichern(patnr As Integer, kassenr As Integer, ByRef rezept As ECardModul.REZ2.eRezeptVerordner)
+    Public Sub KonsultationSpeichern(patnr As Integer, kassenr As Integer, ByRef rezept As Global.ECardModul.REZ2.eRezeptVerordner)
         Dim transaction As OleDb.OleDbTransaction = Nothing
         Dim success As Boolean = False
         Dim sQuery As String = ""

@@ -437,8 +437,8 @@ Partial Module Globals
                     WriteLogFile("GetServices")
                     ' getServices is the first SOAP round trip, so an unreachable box usually
                     ' fails here and lands in the catch.
-                    Dim services() As ECardModul.MANAGER.service = ginaServiceManager.getServices()
-                    For Each svc As ECardModul.MANAGER.service In services
+                    Dim services() As Global.ECardModul.MANAGER.service = ginaServiceManager.getServices()
+                    For Each svc As Global.ECardModul.MANAGER.service In services
                         WriteLogFile("Service: " & svc.description & "; " & svc.endPointURL & "; " & svc.name & "; " & svc.type)
                     Next
 

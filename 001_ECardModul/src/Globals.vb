@@ -181,7 +181,7 @@ Partial Module Globals
     ''' AbrFlag selects abreinstellungen instead of einstellungen. Only exactly one matching row
     ''' yields a value; zero or several rows return "".
     ''' </summary>
-    Public Function ReadGlobalSetup(Einstellung As String, flags As Integer, AbrFlag As Boolean) As String
+    Public Function ReadGlobalSetup(Einstellung As String, Optional flags As Integer = 0, Optional AbrFlag As Boolean = False) As String
 
         Dim Wert As String
         Dim sdb As System.Data.DataSet

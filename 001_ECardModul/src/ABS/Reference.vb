@@ -936,7 +936,7 @@ Namespace ABS
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://soap.base.client.chipkarte.at"),  _
-     System.Xml.Serialization.XmlIncludeAttribute(GetType(ECardModul.ABS.svtProperty))>  _
+     System.Xml.Serialization.XmlIncludeAttribute(GetType(Global.ECardModul.ABS.svtProperty))>  _
     Partial Public Class baseProperty
         
         ''' <summary>

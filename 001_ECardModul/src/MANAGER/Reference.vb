@@ -100,4 +100,56 @@ Namespace MANAGER
         End Property
     End Class
     
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("wsdl", "4.8.3928.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://soap.client.chipkarte.at")>  _
+    Partial Public Class service
+        
+        Private descriptionField As String
+        
+        Private endPointURLField As String
+        
+        Private nameField As String
+        
+        Private typeField As String
+        
+        Public Property description() As String
+            Get
+                Return Me.descriptionField
+            End Get
+            Set
+                Me.descriptionField = value
+            End Set
+        End Property
+        
+        Public Property endPointURL() As String
+            Get
+                Return Me.endPointURLField
+            End Get
+            Set
+                Me.endPointURLField = value
+            End Set
+        End Property
+        
+        Public Property name() As String
+            Get
+                Return Me.nameField
+            End Get
+            Set
+                Me.nameField = value
+            End Set
+        End Property
+        
+        Public Property type() As String
+            Get
+                Return Me.typeField
+            End Get
+            Set
+                Me.typeField = value
+            End Set
+        End Property
+    End Class
+    
 End Namespace

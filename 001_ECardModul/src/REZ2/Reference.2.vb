@@ -611,7 +611,7 @@ Namespace REZ2
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://exceptions.soap.base.client.chipkarte.at")>  _
     Public Class serviceExceptionContent
-        Inherits ECardModul.REZ2.baseExceptionContent
+        Inherits Global.ECardModul.REZ2.baseExceptionContent
     End Class
     
     ''' <summary>
@@ -624,7 +624,7 @@ Namespace REZ2
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://exceptions.soap.base.client.chipkarte.at")>  _
     Public Class dialogExceptionContent
-        Inherits ECardModul.REZ2.baseExceptionContent
+        Inherits Global.ECardModul.REZ2.baseExceptionContent
     End Class
     
     ''' <summary>

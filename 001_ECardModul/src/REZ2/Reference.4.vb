@@ -823,4 +823,61 @@ Namespace REZ2
         End Sub
     End Class
     
+    <System.ServiceModel.MessageContractAttribute(WrapperName:="selbstAbgegebeneERezepteSuchenResponse", WrapperNamespace:="http://soap.rez.client.chipkarte.at", IsWrapped:=true),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
+    Public Class selbstAbgegebeneERezepteSuchenResponse
+        
+        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="http://soap.rez.client.chipkarte.at", Order:=0)>  _
+        Public [return]() As eRezeptAbgeberReferenz
+        
+        Public Sub New()
+            MyBase.New
+        End Sub
+        
+        Public Sub New(ByVal [return]() As eRezeptAbgeberReferenz)
+            MyBase.New
+            Me.[return] = [return]
+        End Sub
+    End Class
+    
+    <System.ServiceModel.MessageContractAttribute(WrapperName:="selbstabgegebenePapierrezepteSuchenResponse", WrapperNamespace:="http://soap.rez.client.chipkarte.at", IsWrapped:=true),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
+    Public Class selbstabgegebenePapierrezepteSuchenResponse
+        
+        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="http://soap.rez.client.chipkarte.at", Order:=0)>  _
+        Public [return]() As papierrezeptReferenz
+        
+        Public Sub New()
+            MyBase.New
+        End Sub
+        
+        Public Sub New(ByVal [return]() As papierrezeptReferenz)
+            MyBase.New
+            Me.[return] = [return]
+        End Sub
+    End Class
+    
+    <System.ServiceModel.MessageContractAttribute(WrapperName:="selbsterstellteERezepteSuchenResponse", WrapperNamespace:="http://soap.rez.client.chipkarte.at", IsWrapped:=true),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
+    Public Class selbsterstellteERezepteSuchenResponse
+        
+        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="http://soap.rez.client.chipkarte.at", Order:=0)>  _
+        Public [return]() As eRezeptVerordnerReferenz
+        
+        Public Sub New()
+            MyBase.New
+        End Sub
+        
+        Public Sub New(ByVal [return]() As eRezeptVerordnerReferenz)
+            MyBase.New
+            Me.[return] = [return]
+        End Sub
+    End Class
+    
 End Namespace

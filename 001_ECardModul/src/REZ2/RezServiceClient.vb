@@ -126,7 +126,7 @@ Namespace REZ2
             Dim retVal As REZ2.blankoERezepteErstellenResponse = CType(Me,REZ2.IRezService).blankoERezepteErstellen(inValue)
             ' If the response holds no value, Nothing is passed on unchanged. Check it before
             ' using it as a byte array.
-            Return retVal.@return
+            Return retVal.[return]
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
@@ -224,7 +224,7 @@ Namespace REZ2
             inValue.entkoppeln = entkoppeln
             inValue.a5Druck = a5Druck
             Dim retVal As REZ2.eRezeptEMedikationKoppelnEntkoppelnResponse = CType(Me,REZ2.IRezService).eRezeptEMedikationKoppelnEntkoppeln(inValue)
-            Return retVal.@return
+            Return retVal.[return]
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
@@ -271,7 +271,7 @@ Namespace REZ2
             inValue.dialogId = dialogId
             inValue.anzahl = anzahl
             Dim retVal As REZ2.eRezeptIdsErstellenResponse = CType(Me,REZ2.IRezService).eRezeptIdsErstellen(inValue)
-            Return retVal.@return
+            Return retVal.[return]
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
@@ -328,7 +328,7 @@ Namespace REZ2
             inValue.dialogId = dialogId
             inValue.suchkriterien = suchkriterien
             Dim retVal As REZ2.eRezepteDatensatzDownloadenResponse = CType(Me,REZ2.IRezService).eRezepteDatensatzDownloaden(inValue)
-            Return retVal.@return
+            Return retVal.[return]
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
@@ -361,7 +361,7 @@ Namespace REZ2
             inValue.zulassungsnummer = zulassungsnummer
             inValue.nurWechselwirkungsrelevant = nurWechselwirkungsrelevant
             Dim retVal As REZ2.medikamentenSucheResponse = CType(Me,REZ2.IRezService).medikamentenSuche(inValue)
-            Return retVal.@return
+            Return retVal.[return]
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
@@ -434,7 +434,7 @@ Namespace REZ2
             inValue.dialogId = dialogId
             inValue.suchkriterien = suchkriterien
             Dim retVal As REZ2.regoDatensatzDownloadenResponse = CType(Me,REZ2.IRezService).regoDatensatzDownloaden(inValue)
-            Return retVal.@return
+            Return retVal.[return]
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
@@ -462,7 +462,7 @@ Namespace REZ2
             inValue.dialogId = dialogId
             inValue.suchkriterien = suchkriterien
             Dim retVal As REZ2.selbstAbgegebeneERezepteSuchenResponse = CType(Me,REZ2.IRezService).selbstAbgegebeneERezepteSuchen(inValue)
-            Return retVal.@return
+            Return retVal.[return]
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
@@ -491,7 +491,7 @@ Namespace REZ2
             inValue.dialogId = dialogId
             inValue.suchkriterien = suchkriterien
             Dim retVal As REZ2.selbstabgegebenePapierrezepteSuchenResponse = CType(Me,REZ2.IRezService).selbstabgegebenePapierrezepteSuchen(inValue)
-            Return retVal.@return
+            Return retVal.[return]
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
@@ -520,7 +520,7 @@ Namespace REZ2
             inValue.dialogId = dialogId
             inValue.suchkriterien = suchkriterien
             Dim retVal As REZ2.selbsterstellteERezepteSuchenResponse = CType(Me,REZ2.IRezService).selbsterstellteERezepteSuchen(inValue)
-            Return retVal.@return
+            Return retVal.[return]
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _

@@ -1,0 +1,27 @@
+#!/usr/bin/env bash
+# Installs what is missing (Debian packages), builds every project and runs all tests under Xvfb.
+set -euo pipefail
+cd "$(dirname "$0")"
+
+packages="mono-complete xvfb xauth"
+missing=""
+for p in $packages; do
+  dpkg -s "$p" >/dev/null 2>&1 || missing="$missing $p"
+done
+if [ -n "$missing" ]; then
+  apt-get update -qq
+  DEBIAN_FRONTEND=noninteractive apt-get install -y -qq $missing
+fi
+
+dotnet build Dental.sln -nologo -v q
+
+passed=0; failed=0; status=0
+for t in */tests/*.??proj; do
+  log=$(mktemp)
+  xvfb-run -a dotnet test "$t" --no-build -nologo 2>&1 | tee "$log" || status=1
+  passed=$((passed + $(awk -F'Passed: *' 'NF>1{n+=$2+0} END{print n+0}' "$log")))
+  failed=$((failed + $(awk -F'Failed: *' 'NF>1{n+=$2+0} END{print n+0}' "$log")))
+  rm -f "$log"
+done
+echo "$passed passed, $failed failed"
+exit $status
