@@ -54,7 +54,7 @@ Public Class ECardModul
                 End
             Case "KONS"
                 Dim dialogid As String
-                oDate = DateTime.Parse(oDate)
+                oDate = DateTime.Parse(oParam)
                 Dim oDateBis As DateTime = DateTime.Parse(oDate)
                 dialogid = SearchOpenOnlineDialog()
                 ' An empty id means no online dialog was found. In that case the KONS command does
@@ -188,7 +188,7 @@ Public Class ECardModul
 
         If (nOrd > 0) Then
             For Each row In ds.Tables(0).Rows()
-                matchFound = False
+                matchFound = False : keineDialoge = False
                 dd = CDate(row("datum"))
                 DialogeLog.AppendText(dd.ToString("yy-MM-dd HH:mm:ss") & " " & row("ordinationid").ToString & " " & row("cin").ToString & vbNewLine)
                 ' Rows from other hosts are still written to DialogeLog above, but only this

@@ -350,7 +350,7 @@ Public Class ERezeptAusstellen
     End Sub
 
     Private Sub HinzufuegenButton_Click(sender As Object, e As EventArgs) Handles HinzufuegenButton.Click
-        If Me.MedikamenteListBox.SelectedIndex >= 0 Then
+        If Me.MedikamenteListBox.SelectedIndex >= 0 AndAlso Me.MedikamenteListBox.SelectedIndex < medikamentSuche.Count Then
             ' The list box index maps directly to medikamentSuche because the search fills both in
             ' the same order.
             Dim med As REZ2.arzneimittel = medikamentSuche(Me.MedikamenteListBox.SelectedIndex)
@@ -360,6 +360,8 @@ Public Class ERezeptAusstellen
             verord.handelsname = med.handelsname
             verord.heilmittelart = "ASP"
             verord.packungsanzahl = "1"
+            If Me.MedikamentMIRCheckBox.Checked Then verord.mir = "true"
+            If Me.MedikamentNurTagesbedarfCheckBox.Checked Then verord.auseinzelungTagesbedarf = "true"
             Select Case DosierungComboBox.SelectedIndex
                 Case 1, 2
                 Case 3, 4

@@ -25,6 +25,7 @@ Partial Class ERezepteUebersicht
         Me.SchliessenBtn = New System.Windows.Forms.Button()
         Me.StornoBtn = New System.Windows.Forms.Button()
         Me.FetchBtn = New System.Windows.Forms.Button()
+        Me.RefreshBtn = New System.Windows.Forms.Button()
         Me.RezeptListView = New System.Windows.Forms.ListView()
         Me.ColumnHeader1 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.ColumnHeader2 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
@@ -93,6 +94,15 @@ Partial Class ERezepteUebersicht
         Me.ColumnHeader4.Text = "Storniert"
         Me.ColumnHeader4.Width = 180
         '
+        'RefreshBtn
+        '
+        Me.RefreshBtn.Location = New System.Drawing.Point(330, 388)
+        Me.RefreshBtn.Name = "RefreshBtn"
+        Me.RefreshBtn.Size = New System.Drawing.Size(153, 34)
+        Me.RefreshBtn.TabIndex = 13
+        Me.RefreshBtn.Text = "Aktualisieren"
+        Me.RefreshBtn.UseVisualStyleBackColor = True
+        '
         'ERezepteUebersicht
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 16.0!)
@@ -100,6 +110,7 @@ Partial Class ERezepteUebersicht
         Me.ClientSize = New System.Drawing.Size(993, 431)
         Me.Controls.Add(Me.RezeptListView)
         Me.Controls.Add(Me.FetchBtn)
+        Me.Controls.Add(Me.RefreshBtn)
         Me.Controls.Add(Me.StornoBtn)
         Me.Controls.Add(Me.SchliessenBtn)
         Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))

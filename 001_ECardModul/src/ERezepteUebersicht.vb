@@ -20,8 +20,8 @@ Public Class ERezepteUebersicht
         For i = 0 To Results.Count - 1
             Dim ListItem As New ListViewItem(Results(i).ausstellungsdatum)
             ListItem.SubItems.Add(Results(i).rezId)
+            Dim rezept As REZ2.eRezeptVerordner = Nothing
             Try
-                Dim rezept As REZ2.eRezeptVerordner = Nothing
                 rezept = proxy.verordnerERezeptRezIdAbfragen(MeineDialogId, Results(i).rezId, False)
                 If IsObject(rezept) Then
                     If IsObject(rezept.verordnungen) Then
@@ -30,6 +30,7 @@ Public Class ERezepteUebersicht
                         If rezept.verordnungen.Count > 0 Then
                             WriteLogFile("Rezept " + CStr(i + 1) + " " + Results(i).rezId + " erfolgreich geholt")
                             Rezepte.Add(rezept)
+                            ListItem.Tag = rezept
                             Dim mname As String = ""
                             ' Trade names are joined with a bare comma, e.g. "A,B".
                             For Each rez As REZ2.verordnung In rezept.verordnungen
@@ -46,7 +47,7 @@ Public Class ERezepteUebersicht
                 ' A failed fetch is only logged, and the row is still added.
                 WriteLogFile("Exception hole Rezept " + Results(i).rezId)
             End Try
-            ListItem.SubItems.Add(Rezepte(i).storniertAm)
+            ListItem.SubItems.Add(If(IsObject(rezept), rezept.storniertAm, ""))
             RezeptListView.Items.Add(ListItem)
         Next
         RezeptListView.Refresh()
@@ -60,6 +61,7 @@ Public Class ERezepteUebersicht
         For i = 0 To Rezepte.Count - 1
             Dim ListItem As New ListViewItem(Rezepte(i).ausstellungsdatum)
             ListItem.SubItems.Add(Rezepte(i).rezId)
+            ListItem.Tag = Rezepte(i)
             Try
                 Dim mname As String = ""
                 For Each rez As REZ2.verordnung In Rezepte(i).verordnungen
@@ -77,7 +79,8 @@ Public Class ERezepteUebersicht
         RezeptListView.Refresh()
     End Sub
 
-    Private Sub RefreshBtn_Click(sender As Object, e As EventArgs)
+    Private Sub RefreshBtn_Click(sender As Object, e As EventArgs) Handles RefreshBtn.Click
+        RefreshListe()
     End Sub
 
     Private Sub StornoBtn_Click(sender As Object, e As EventArgs) Handles StornoBtn.Click
@@ -90,9 +93,10 @@ Public Class ERezepteUebersicht
                     ' The entry is removed from Rezepte and from the list only after the cancel
                     ' call returns without an exception, so a failed cancellation leaves the row
                     ' in place.
-                    proxy.selbsterstelltesERezeptStornieren(MeineDialogId, Rezepte(index).rezId)
-                    ' Both lists are removed at the same index so their positions stay paired.
-                    Rezepte.RemoveAt(index)
+                    Dim rez As REZ2.eRezeptVerordner = RezeptListView.Items(index).Tag
+                    proxy.selbsterstelltesERezeptStornieren(MeineDialogId, rez.rezId)
+                    ' The row's prescription leaves Rezepte and its row leaves the list.
+                    Rezepte.Remove(rez)
                     RezeptListView.Items.RemoveAt(index)
                 Catch ex As Exception
                     WriteLogFile("Exception loesche " + Results(index).rezId)
@@ -105,7 +109,7 @@ Public Class ERezepteUebersicht
             Dim index = If(RezeptListView.SelectedIndices.Count > 0, RezeptListView.SelectedIndices(0), -1)
             If index >= 0 Then
                 Try
-                    Dim rez = Rezepte(index)
+                    Dim rez As REZ2.eRezeptVerordner = RezeptListView.Items(index).Tag
                     If IsObject(rez) Then
                         ' A printout length of 1000 or less is treated as unavailable and shows
                         ' the message instead of printing.

@@ -164,7 +164,7 @@ Partial Module Globals
                 End If
                 Dim vorname As String
                 Dim nachname As String
-                If (String.IsNullOrEmpty(kons.versichertenDaten.druckVorname) AndAlso String.IsNullOrEmpty(kons.versichertenDaten.druckVorname)) Then
+                If (String.IsNullOrEmpty(kons.versichertenDaten.druckVorname) AndAlso String.IsNullOrEmpty(kons.versichertenDaten.druckNachname)) Then
                     vorname = kons.versichertenDaten.vorname
                     nachname = kons.versichertenDaten.nachname
                 Else
@@ -231,7 +231,7 @@ Partial Module Globals
 
             Dim nachname As String
             Dim vorname As String
-            If (String.IsNullOrEmpty(pers.druckNachname) AndAlso String.IsNullOrEmpty(pers.druckNachname)) Then
+            If (String.IsNullOrEmpty(pers.druckNachname) AndAlso String.IsNullOrEmpty(pers.druckVorname)) Then
                 nachname = pers.nachname
                 vorname = pers.vorname
             Else

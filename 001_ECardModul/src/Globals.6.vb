@@ -201,8 +201,8 @@ Partial Module Globals
 
                 ' A cancelled prescription is stored with codes 'RS' and its cancellation date as
                 ' bearbeitungsdatum. Otherwise the codes are 'RZ' and the issue date is used.
-                If String.IsNullOrWhiteSpace(rezept.storniert) = False AndAlso String.IsNullOrWhiteSpace(rezept.storniert) = False Then
-                    Dim dStorn As DateTime = New DateTime(Integer.Parse(Right(rezept.storniert, 4)), Integer.Parse(Mid(rezept.storniert, 3, 2)), Integer.Parse(Left(rezept.storniert, 2)))
+                If String.IsNullOrWhiteSpace(rezept.storniert) = False AndAlso String.IsNullOrWhiteSpace(rezept.storniertAm) = False Then
+                    Dim dStorn As DateTime = New DateTime(Integer.Parse(Right(rezept.storniertAm, 4)), Integer.Parse(Mid(rezept.storniertAm, 3, 2)), Integer.Parse(Left(rezept.storniertAm, 2)))
                     dEintrag = dStorn
                     ' Only 14 of the 27 columns are placeholders. The others are literals here, so
                     ' the parameter list below has 14 entries.

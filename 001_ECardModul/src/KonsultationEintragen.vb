@@ -225,7 +225,7 @@ Public Class KonsultationEintragen
                 ElseIf vCard.cardType = "e-card" Then
                     SVNRTbx.Enabled = False
                     SVNRTbx.Text = vCard.nummer
-                    KartenInfoTbx.Text = Trim(vCard.titel & " " & vCard.vorname & " " & vCard.nachname) & Environment.NewLine & vCard.SVNR & " (e-card)"
+                    KartenInfoTbx.Text = Trim(vCard.titel & " " & vCard.vorname & " " & vCard.nachname) & Environment.NewLine & vCard.nummer & " (e-card)"
                     PruefenBtn.Enabled = True
                     RezeptSuchen.Enabled = True
                     RezeptAusstellen.Enabled = True

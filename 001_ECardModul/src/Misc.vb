@@ -20,7 +20,7 @@ Public Class Misc
             If m.WParam.ToInt32() <> 10000 Then
                 Dim FileName As String = globalTempDirectory & "\" & AppLink & globalBehandler & m.WParam.ToInt32().ToString("0000") & ".d2"
                 msg = ReadFileString(FileName)
-                msg = MyTrim(msg)
+                msg = MyTrim(Split(msg, vbLf)(0))
                 IO.File.Delete(FileName)
             End If
 
@@ -69,7 +69,7 @@ Public Class Misc
                     For Each datarow As Data.DataRow In RS.Tables(0).Rows
                         actDialog = datarow("dialogid").ToString
                         actOrd = datarow("ordinationid").ToString
-                        actPerformOnline = False
+                        actPerformOnline = False : doDel = False
                         Try
                             Dim property_s() As Global.ECardModul.BASE.[property] = ginaBaseManager.checkStatus(actDialog)
                             For Each p As Global.ECardModul.BASE.[property] In property_s
@@ -346,6 +346,7 @@ Public Class Misc
                                                         globalOCard.Add(actBaseCard.cin, actBaseCard)
 
                                                         If sqlstring <> "" And PIN <> "" Then
+                                                            AppendPINOCard(actBaseCard.cin, PIN)
                                                         End If
                                                     End If
                                                 End If
