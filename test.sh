@@ -3,7 +3,7 @@
 set -euo pipefail
 cd "$(dirname "$0")"
 
-packages="mono-complete xvfb xauth"
+packages="mono-complete xvfb xauth gcc libx11-dev"
 missing=""
 for p in $packages; do
   dpkg -s "$p" >/dev/null 2>&1 || missing="$missing $p"
@@ -13,6 +13,7 @@ if [ -n "$missing" ]; then
   DEBIAN_FRONTEND=noninteractive apt-get install -y -qq $missing
 fi
 
+stubs/win32/build.sh
 dotnet build Dental.sln -nologo -v q
 
 passed=0; failed=0; status=0
