@@ -2,8 +2,9 @@
 # Installs what is missing (Debian packages), builds every project and runs all tests under Xvfb.
 set -euo pipefail
 cd "$(dirname "$0")"
+export MONO_IOMAP=all
 
-packages="mono-complete xvfb xauth gcc libx11-dev"
+packages="mono-complete xvfb xauth gcc libx11-dev sqlite3"
 missing=""
 for p in $packages; do
   dpkg -s "$p" >/dev/null 2>&1 || missing="$missing $p"
