@@ -4,7 +4,7 @@ set -euo pipefail
 cd "$(dirname "$0")"
 export MONO_IOMAP=all
 
-packages="mono-complete xvfb xauth gcc libx11-dev sqlite3"
+packages="mono-complete xvfb xauth gcc libx11-dev sqlite3 openssl cups printer-driver-cups-pdf poppler-utils zbar-tools locales"
 missing=""
 for p in $packages; do
   dpkg -s "$p" >/dev/null 2>&1 || missing="$missing $p"
@@ -14,8 +14,13 @@ if [ -n "$missing" ]; then
   DEBIAN_FRONTEND=noninteractive apt-get install -y -qq $missing
 fi
 
+# de_AT for the runs of 003 (Mono reads LANG itself; this only keeps Gtk quiet)
+locale -a | grep -qix 'de_AT.utf8' || { sed -i 's/^# *\(de_AT.UTF-8 UTF-8\)/\1/' /etc/locale.gen && locale-gen >/dev/null; }
+
 stubs/win32/build.sh
 dotnet build Dental.sln -nologo -v q
+
+stubs/crystal/printer.sh
 
 passed=0; failed=0; status=0
 for t in */tests/*.??proj; do

@@ -7,41 +7,42 @@ Module Globals
     ''' The ANSI entry point is used, so strings pass through the system code page.
     ''' </summary>
     Public Declare Function GetPrivateProfileString Lib "kernel32.dll" Alias "GetPrivateProfileStringA" _
-        (ByVal lpApplicationName As String,
-         ByVal lpKeyName As String,
-         ByVal lpDefault As String,
-         ByVal lpReturnedString As StringBuilder,
+        (<MarshalAs(UnmanagedType.LPStr)> ByVal lpApplicationName As String,
+         <MarshalAs(UnmanagedType.LPStr)> ByVal lpKeyName As String,
+         <MarshalAs(UnmanagedType.LPStr)> ByVal lpDefault As String,
+         ByVal lpReturnedString() As Byte,
          ByVal nSize As Int32,
          ByVal lpFileName As String) As Int32
 
 
     Public Function GetSetting(ByVal appname As String,
-                               ByVal keyname As String,
-                               ByVal defval As String,
-                               ByVal filename As String) As String
+                               Optional ByVal keyname As String = Nothing,
+                               Optional ByVal defval As String = "",
+                               Optional ByVal filename As String = "") As String
 
-        ' Set up a StringBuilder object to hold the returned value.
-        Dim rt As New StringBuilder(1024)
+        ' Set up a byte buffer to hold the returned value (a StringBuilder would stop at the first NUL of a list).
+        Dim rt(1023) As Byte
         Dim ret As Int32 = 0
 
         ' Check what is provided in the appname and keyname fields and
         ' call the GetPrivateProfileString API function to retrieve the string.
         If Appname Is Nothing OrElse Appname = "" Then
             ' If appname is missing, app names are returned.
-            ret = GetPrivateProfileString(Nothing, keyname, defval, rt, rt.Capacity, filename)
+            ret = GetPrivateProfileString(Nothing, keyname, defval, rt, rt.Length, filename)
         ElseIf keyname Is Nothing OrElse keyname = "" Then
             ' If keyname is missing, key names in an app are returned.
-            ret = GetPrivateProfileString(appname, Nothing, defval, rt, rt.Capacity, filename)
+            ret = GetPrivateProfileString(appname, Nothing, defval, rt, rt.Length, filename)
         Else
             ' If both appname and keyname are given,  the value for that key is returned.
-            ret = GetPrivateProfileString(appname, keyname, defval, rt, rt.Capacity, filename)
+            ret = GetPrivateProfileString(appname, keyname, defval, rt, rt.Length, filename)
         End If
 
         ' If the API method returns a value greater than zero, data is returned.
         If ret > 0 Then
             ' ret counts the copied characters without the terminating null, so Left cuts the
-            ' buffer to that length; results are capped by the 1024-character buffer.
-            Return Trim(Left(rt.ToString, ret))
+            ' buffer to that length; a list keeps its NUL-separated names without the last NUL.
+            ' Results are capped by the 1024-byte buffer.
+            Return Trim(Left(Encoding.Default.GetString(rt), ret).TrimEnd(Chr(0)))
         Else
             ' Reached only when the copied string is empty, for example an empty value with an
             ' empty defval.

@@ -829,7 +829,7 @@ namespace eu.renverel.regkassacmd
                             // for it to close.
                             inphase = 77;
                             ReportviewForm reportDlg = new ReportviewForm(); 
-                            if (BonFormat.ToUpper().IndexOf(@"A4") > 0)
+                            if (BonFormat.ToUpper().IndexOf(@"A4") >= 0)
                             {
                                 KassenBon1A4 KassenBon = new KassenBon1A4();
                                 KassenBon.SetDataSource(BonsDataset);
@@ -865,7 +865,7 @@ namespace eu.renverel.regkassacmd
                         else
                         {
                             inphase = 90;
-                            if (BonFormat.ToUpper().IndexOf(@"A4") > 0)
+                            if (BonFormat.ToUpper().IndexOf(@"A4") >= 0)
                             {
                                 KassenBon1A4 KassenBon = new KassenBon1A4();
                                 KassenBon.SetDataSource(BonsDataset);
@@ -959,6 +959,7 @@ namespace eu.renverel.regkassacmd
                         inphase = 90;
                         break;
                     case 85:
+                        {
                         StatusInfo.Text = @"Schreibe " + fileoutaes;
                         StatusInfo.Refresh();
                         fileouttemp = fileoutaes + @".tmp";
@@ -1042,6 +1043,7 @@ namespace eu.renverel.regkassacmd
                         }
                         inphase = 90;
                         break;
+                        }
                     case 90:
                         StatusInfo.Text = @"Ende";
                         StatusInfo.Refresh();
