@@ -4,7 +4,7 @@ set -euo pipefail
 cd "$(dirname "$0")"
 export MONO_IOMAP=all
 
-packages="mono-complete xvfb xauth gcc libx11-dev sqlite3 openssl cups printer-driver-cups-pdf poppler-utils zbar-tools locales"
+packages="mono-complete xvfb xauth gcc libx11-dev sqlite3 openssl cups printer-driver-cups-pdf poppler-utils zbar-tools locales curl ca-certificates"
 missing=""
 for p in $packages; do
   dpkg -s "$p" >/dev/null 2>&1 || missing="$missing $p"
@@ -21,6 +21,8 @@ stubs/win32/build.sh
 dotnet build Dental.sln -nologo -v q
 
 stubs/crystal/printer.sh
+stubs/gina/start.sh
+trap 'stubs/gina/stop.sh' EXIT
 
 passed=0; failed=0; status=0
 for t in */tests/*.??proj; do
