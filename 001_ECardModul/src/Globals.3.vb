@@ -344,7 +344,7 @@ Partial Module Globals
             cmd.Parameters.AddWithValue("nachnamelatin1", ec.nachnameLatin1 & "")
             cmd.Parameters.AddWithValue("titelhinten", ec.titelHinten & "")
             cmd.Parameters.AddWithValue("titelhintenlatin1", ec.titelHintenLatin1 & "")
-            cmd.Parameters.AddWithValue("svnummer", ec.nummer)
+            cmd.Parameters.AddWithValue("svnummer", ec.nummer & "")
             cmd.Parameters.AddWithValue("patnr", patnr)
             WriteLogFile("sql " & sSql)
             cmd.ExecuteNonQuery()

@@ -12,8 +12,10 @@
 set -euo pipefail
 [ -n "${DISPLAY:-}" ] || exec xvfb-run -a "$0" "$@"
 here=$(cd "$(dirname "$0")" && pwd)
-"$here/../gina/start.sh"
-trap '"$here/../gina/stop.sh"' EXIT
+# the appliance's stand-in, stopped at the end only when this run started it
+gina=$("$here/../gina/start.sh"); echo "$gina"
+stop_gina=true; case "$gina" in *"already running"*) stop_gina=: ;; esac
+trap '$stop_gina && "$here/../gina/stop.sh"' EXIT
 mkdir -p "$1"
 root=$(cd "$1" && pwd)
 env=$("$here/practice.sh" "$root" | grep -E '^(export )?[A-Za-z_]+=' | sed 's/^export //')
@@ -23,6 +25,6 @@ echo "DISPLAY=$DISPLAY"; [ -z "${XAUTHORITY:-}" ] || echo "XAUTHORITY=$XAUTHORIT
 : > host.log
 mono "$here/bin/Debug/net48/HostStandIn.exe" run > >(tee host.log) &
 host=$!
-trap 'kill $host 2>/dev/null; "$here/../gina/stop.sh"' EXIT
+trap 'kill $host 2>/dev/null; $stop_gina && "$here/../gina/stop.sh"' EXIT
 for i in $(seq 150); do grep -qs '^BEHA window' host.log && break; sleep 0.2; done
 mono "$here/../../001_ECardModul/src/bin/Debug/net48/ECardModul.exe"
