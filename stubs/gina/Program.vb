@@ -66,6 +66,9 @@ Module Program
         System.Console.WriteLine(Date.Now.ToString("HH:mm:ss") & " " & ctx.Request.Method & " " & path & " " & what & " -> " & status)
         ctx.Response.StatusCode = status
         ctx.Response.ContentType = contentType
+        ' One request a connection: on Mono a synchronous WCF call on the UI thread that reuses a
+        ' connection of the module's card polling (HttpClient) can wait until its timeout.
+        ctx.Response.Headers("Connection") = "close"
         Await ctx.Response.WriteAsync(answer)
     End Function
 End Module

@@ -232,12 +232,14 @@ Public Module Soap
                             <b:titelVorne><%= p.@titel %></b:titelVorne>, <b:vorname><%= p.@vorname %></b:vorname>)
     End Function
 
-    ''' <summary>konsultationsDaten: the Beleg in the formats the client reads, the insured person,
-    ''' and the patient as relative when co-insured.</summary>
+    ''' <summary>konsultationsDaten: the Beleg in the formats the client reads, the patient as
+    ''' versichertenDaten and, when co-insured, the insured person the claim derives from as
+    ''' angehoerigenDaten (the client gives the Schein and the row to the first, and links the
+    ''' patient's versicherternr to the second).</summary>
     Private Function KonsDaten(x As Konsultation) As XElement
         Dim ins As XElement = Insured(x.Patient)
         Return <k:konsultationsDaten>
-                   <%= If(ins Is x.Patient, Nothing, SvPerson(GetXmlNamespace(k) + "angehoerigenDaten", x.Patient)) %>
+                   <%= If(ins Is x.Patient, Nothing, SvPerson(GetXmlNamespace(k) + "angehoerigenDaten", ins)) %>
                    <k:konsultationsBeleg>
                        <k:abrechnungsPeriode><%= x.Datum.ToString("yyyyMM") %></k:abrechnungsPeriode>
                        <k:anspruchsart><%= ins.@anspruchsart %></k:anspruchsart>
@@ -267,7 +269,7 @@ Public Module Soap
                        <k:version>1</k:version>
                        <k:vpNummer><%= x.Vp.@vpnr %></k:vpNummer>
                    </k:konsultationsBeleg>
-                   <%= SvPerson(GetXmlNamespace(k) + "versichertenDaten", ins) %>
+                   <%= SvPerson(GetXmlNamespace(k) + "versichertenDaten", x.Patient) %>
                </k:konsultationsDaten>
     End Function
 End Module
