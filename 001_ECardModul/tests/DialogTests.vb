@@ -1,5 +1,3 @@
-Imports System.Data
-Imports System.Net
 Imports System.Windows.Forms
 
 ' The o-card's dialogs with the e-card appliance's stand-in (stubs/gina, on $GINA_PORT): opened by
@@ -10,27 +8,25 @@ Imports System.Windows.Forms
 Public Class DialogTests
     Implements IDisposable
     Private Const Leser As String = "LESER3"
-    Private root As String
+    Private ReadOnly praxis As New Praxis(Leser)
 
-    ' The practice, the module's service managers as its first poll makes them, the o-card in.
+    ' The practice (see Praxis.vb), the module's service managers as its first poll makes them,
+    ' the o-card in.
     Public Sub New()
-        GinaTests.Praxis(Leser, root)
+        praxis.OeffneDatenbanken()
         InitGINAManagers()
         Assert.NotNull(ginaAuthManager)
-        GinaTests.Bediene("insert?reader=" & Leser & "&card=ocard")
+        Bediene("insert?reader=" & Leser & "&card=ocard")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         If ginaAuthManager IsNot Nothing Then SchliesseDialoge()
-        GinaTests.Bediene("pull?reader=" & Leser)
-        GinaTests.Aufraeumen(root)
+        praxis.Dispose()
     End Sub
 
     ' The o-card's reader answer to its PIN, as Misc.TickTack_Tick asks for it.
     Private Function Karte(pin As String) As BaseCard
-        Using c As New WebClient()
-            Return New BaseCard(c.UploadString("https://" & ginaHostIPAddress & "/lanccr/v1/" & Leser & "/status", "{ ""sigType"":""vp"", ""pin"":""" & pin & """ }"))
-        End Using
+        Return GinaPraxis.Karte("{ ""sigType"":""vp"", ""pin"":""" & pin & """ }", Leser)
     End Function
 
     ' CreateGinaDialog with its two WaehleOrdinationID windows answered as the user would: the
@@ -50,20 +46,13 @@ Public Class DialogTests
         End Using
     End Function
 
-    Private Function Zeilen(sql As String) As String()
-        Dim ds As DataSet = OpenRecordset(globalTempDB, sql)
-        Dim werte As String() = ds.Tables(0).Rows.Cast(Of DataRow)().Select(Function(z) String.Join(" ", z.ItemArray)).ToArray()
-        CloseRecordset(ds)
-        Return werte
-    End Function
-
     <Fact>
     Public Sub CreateGinaDialog_WithAToken_StoresTheDialogWithTheChosenOrdinationAndFachgebiet()
         Dim id As String = NeuerDialog(Karte("1234"), "(ORD-1) Vertragszahnaerztin (TB-11)", "(22)")
         Assert.NotEqual("", id)
         Assert.Equal({"80400000000000004711 ORD-1 TB-11 22 " & globalHostName & " " & Leser & " up"},
-                     Zeilen("SELECT cin,ordinationid,taetigkeitid,fachgebietid,hostid,readerid,performing FROM dialoge WHERE dialogid='" & id & "'"))
-        Assert.Contains("dialog " & id & " vp 123456 ORD-1 TB-11 open", GinaTests.Bediene("state"))
+                     Spalte("SELECT cin,ordinationid,taetigkeitid,fachgebietid,hostid,readerid,performing FROM dialoge WHERE dialogid='" & id & "'"))
+        Assert.Contains("dialog " & id & " vp 123456 ORD-1 TB-11 open", Bediene("state"))
     End Sub
 
     <Fact>
@@ -78,8 +67,8 @@ Public Class DialogTests
     Public Sub SchliesseDialoge_ClosesTheDialogAtTheStandInAndInDialoge()
         Dim id As String = NeuerDialog(Karte("1234"), "(ORD-2)", "(21)")
         SchliesseDialoge()
-        Assert.Equal({"closed"}, Zeilen("SELECT performing FROM dialoge WHERE dialogid='" & id & "' AND geschlossen IS NOT NULL"))
-        Assert.Contains("dialog " & id & " vp 123456 ORD-2 TB-21 closed", GinaTests.Bediene("state"))
+        Assert.Equal({"closed"}, Spalte("SELECT performing FROM dialoge WHERE dialogid='" & id & "' AND geschlossen IS NOT NULL"))
+        Assert.Contains("dialog " & id & " vp 123456 ORD-2 TB-21 closed", Bediene("state"))
     End Sub
 
     <Fact>
@@ -87,7 +76,7 @@ Public Class DialogTests
         Dim falsch As BaseCard = Karte("9999")
         Assert.True(String.IsNullOrEmpty(falsch.cardToken), "no token for a wrong PIN")
         Assert.Equal("", NeuerDialog(falsch, "(ORD-2)", "(21)"))
-        Assert.Empty(Zeilen("SELECT dialogid FROM dialoge"))
+        Assert.Empty(Spalte("SELECT dialogid FROM dialoge"))
     End Sub
 
 End Class

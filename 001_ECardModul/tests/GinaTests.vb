@@ -1,6 +1,4 @@
-Imports System.Data
 Imports System.Diagnostics
-Imports System.Net
 Imports System.Text.RegularExpressions
 
 ' The module against the e-card appliance's stand-in (stubs/gina, on $GINA_PORT, default 8443):
@@ -10,127 +8,34 @@ Imports System.Text.RegularExpressions
 <Collection("Globals")>
 Public Class GinaTests
     Implements IDisposable
-    Friend Shared ReadOnly Repo As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", ".."))
-    Friend Shared ReadOnly Port As String = If(Environment.GetEnvironmentVariable("GINA_PORT"), "8443")
     Private Const Leser As String = "LESER2"
-    Private ReadOnly HostLog As New List(Of String)
-    Private ReadOnly Prozesse As New List(Of Process)
-    Private Umgebung As Dictionary(Of String, String)
-    Private root As String
+    Private ReadOnly praxis As New Praxis(Leser)
 
-    ' A practice folder made by practice.sh for the stand-in and one reader; the module's globals
-    ' and both databases as InitialisiereModul sets them there. Returns the environment it prints.
-    Friend Shared Function Praxis(leser As String, ByRef root As String) As Dictionary(Of String, String)
-        Assert.True(Environment.GetEnvironmentVariable("MONO_IOMAP") = "all", "run with MONO_IOMAP=all")
-        root = Path.Combine(Path.GetTempPath(), "ecrd-gina-" & Guid.NewGuid().ToString("N"))
-        Dim psi As New ProcessStartInfo("bash", """" & Path.Combine(Repo, "stubs", "host", "practice.sh") & """ """ & root & """") With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        psi.EnvironmentVariables("GINA_PORT") = Port
-        psi.EnvironmentVariables("READER_ID") = leser
-        Dim env As New Dictionary(Of String, String)
-        Using p As Process = Process.Start(psi)
-            For Each m As Match In Regex.Matches(p.StandardOutput.ReadToEnd(), "^export (\w+)=(.*)$", RegexOptions.Multiline)
-                env(m.Groups(1).Value) = m.Groups(2).Value
-            Next
-            p.WaitForExit()
-            Assert.Equal(0, p.ExitCode)
-        End Using
-        globalPath = Path.Combine(root, "W:", "Dental2000")
-        globalTempDirectory = env("temp")
-        globalHostName = env("COMPUTERNAME")
-        globalMeineKennung = "ECRD"
-        globalBehandler = ReadProfile("Modules", "Behandler", "", False)
-        globalLocalIniPath = globalPath & "\Lokal\Dental2000" & globalBehandler & "_" & globalHostName & ".ini"
-        Dim verbindung As Type = GetType(Globals).Assembly.GetType("System.Data.OleDb.OleDbConnection")
-        globalDB = Activator.CreateInstance(verbindung, "provider=microsoft.jet.oledb.4.0;data source=" & ReadProfile("ECRD", "DatabasePath", "", False))
-        globalDB.Open()
-        globalTempDB = Activator.CreateInstance(verbindung, "provider=microsoft.jet.oledb.4.0;data source=" & globalTempDirectory & "\d2temp" & globalBehandler & ".mdb")
-        globalTempDB.Open()
-        Return env
-    End Function
-
-    ' The stand-in's operator API (what stubs/gina/card.sh calls).
-    Friend Shared Function Bediene(befehl As String) As String
-        Using c As New WebClient()
-            Return c.UploadString("https://127.0.0.1:" & Port & "/operator/" & befehl, "")
-        End Using
-    End Function
-
-    ' Closes the databases and drops the managers, so the next test starts without them.
-    Friend Shared Sub Aufraeumen(root As String)
-        ginaServiceManager = Nothing : ginaBaseManager = Nothing : ginaKseManager = Nothing
-        ginaAuthManager = Nothing : ginaFdasManager = Nothing : ginaForget4Now = False
-        If globalDB IsNot Nothing Then globalDB.Close() : globalDB = Nothing
-        If globalTempDB IsNot Nothing Then globalTempDB.Close() : globalTempDB = Nothing
-        If root IsNot Nothing Then Directory.Delete(root, True)
+    ' The practice (see Praxis.vb) with both databases open.
+    Public Sub New()
+        praxis.OeffneDatenbanken()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each p As Process In Prozesse
-            If Not p.HasExited Then p.Kill() : p.WaitForExit()
-        Next
-        Bediene("pull?reader=" & Leser)
-        Aufraeumen(root)
+        praxis.Dispose()
     End Sub
 
-    Private Function Starte(exe As String, args As String) As Process
-        Dim psi As New ProcessStartInfo("mono", """" & exe & """ " & args) With {.WorkingDirectory = root, .UseShellExecute = False, .RedirectStandardOutput = True}
-        For Each kv In Umgebung
-            psi.EnvironmentVariables(kv.Key) = kv.Value
-        Next
-        Dim p As Process = Process.Start(psi)
-        Prozesse.Add(p)
-        AddHandler p.OutputDataReceived, Sub(o, e)
-                                             SyncLock HostLog
-                                                 If e.Data IsNot Nothing Then HostLog.Add(e.Data)
-                                             End SyncLock
-                                         End Sub
-        p.BeginOutputReadLine()
-        Return p
-    End Function
-
-    Private Shared Function Warte(bedingung As Func(Of Boolean)) As Boolean
-        Dim bis As DateTime = Now.AddSeconds(60)
-        Do Until bedingung()
-            If Now > bis Then Return False
-            Threading.Thread.Sleep(100)
-        Loop
-        Return True
-    End Function
-
-    ' The host's lines holding teil, sorted; Befehle: the commands its module windows received.
-    Private Function Zeilen(teil As String) As String()
-        SyncLock HostLog
-            Return HostLog.Where(Function(z) z.Contains(teil)).OrderBy(Function(z) z).ToArray()
-        End SyncLock
-    End Function
-
+    ' The commands the host's module windows received, sorted.
     Private Function Befehle() As String()
-        Return Zeilen(" <- ")
+        Return praxis.Ausgabe(" <- ")
     End Function
 
     ' How often the module has polled the reader so far (its log line before each request).
     Private Function Abfragen() As Integer
-        Dim datei As String = Path.Combine(globalPath, "Dental2000_" & globalHostName & "_ECRD.log")
-        If Not File.Exists(datei) Then Return 0
-        Using s As New FileStream(datei, FileMode.Open, FileAccess.Read, FileShare.ReadWrite), r As New StreamReader(s)
-            Return Regex.Matches(r.ReadToEnd(), "check " & Leser & " ").Count
-        End Using
-    End Function
-
-    Private Function Spalte(sql As String) As String()
-        Dim ds As DataSet = OpenRecordset(globalTempDB, sql)
-        Dim werte As String() = ds.Tables(0).Rows.Cast(Of DataRow)().Select(Function(z) String.Join(" ", z.ItemArray)).ToArray()
-        CloseRecordset(ds)
-        Return werte
+        Return Regex.Matches(praxis.Log(), "check " & Leser & " ").Count
     End Function
 
     ' The host stand-in and the module as their own processes; returns once the module polls.
     Private Sub StarteModul()
-        Umgebung = Praxis(Leser, root)
         Bediene("pull?reader=" & Leser)
-        Starte(Path.Combine(Repo, "stubs", "host", "bin", "Debug", "net48", "HostStandIn.exe"), "run")
-        Assert.True(Warte(Function() Zeilen(" window ").Length = 4), "the host's windows")
-        Dim modul As Process = Starte(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ECardModul.exe"), "")
+        praxis.Host("run")
+        Assert.True(Warte(Function() praxis.Ausgabe(" window ").Length = 4), "the host's windows")
+        Dim modul As Process = praxis.Modul()
         Assert.True(Warte(Function() modul.HasExited OrElse Abfragen() >= 2), "the module polls " & Leser)
         Assert.False(modul.HasExited)
     End Sub
@@ -164,7 +69,6 @@ Public Class GinaTests
 
     <Fact>
     Public Sub GetServices_Faulting_SetsGinaForget4NowWithTheFaultsCode()
-        Praxis(Leser, root)
         Bediene("offline")
         Try
             InitGINAManagers()

@@ -3,17 +3,11 @@ Imports System.Diagnostics
 Imports System.Windows.Forms
 
 ' e-prescriptions through the module's windows and its WCF client REZ2 against the appliance's
-' stand-in (see GinaPraxis in KonsultationTests.vb). The client reads its endpoint from this
+' stand-in (see PraxisMitDialog in Praxis.vb). The client reads its endpoint from this
 ' assembly's App.config (https://127.0.0.1:8443, as the module's).
 <Collection("Globals")>
 Public Class RezeptTests
-    Implements IDisposable
-    Private ReadOnly root As String = Praxis()
-    Private ReadOnly dialogId As String = Dialog()
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Fertig(root, dialogId)
-    End Sub
+    Inherits PraxisMitDialog
 
     ' The module's own REZ2 client, as its windows make it.
     Private Function Rez() As Object

@@ -31,16 +31,6 @@ Public Class Win32Tests
         End Sub
     End Class
 
-    Private Shared Function Warte(bedingung As Func(Of Boolean), sekunden As Integer) As Boolean
-        Dim bis As DateTime = Now.AddSeconds(sekunden)
-        Do Until bedingung()
-            If Now > bis Then Return False
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop
-        Return True
-    End Function
-
     <Fact>
     Public Sub Profile_WritesReadsBackAndDeletesAKey_InTheLocalAndTheSharedIni()
         Praxis()
