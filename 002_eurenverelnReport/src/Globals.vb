@@ -55,6 +55,8 @@ Module Globals
         If (System.IO.File.Exists(inifile)) Then
             Dim dlgR As New ReportFenster(inifile)
             dlgR.Show()
+            ' A window whose report failed to load is closed once Show is done: a Close inside Load makes Show throw on Mono.
+            If dlgR.ReportAnsicht.ReportSource Is Nothing Then dlgR.Close()
         Else
             MainForm.AddLogLine("INI Datei fehlt: " + inifile)
         End If

@@ -44,8 +44,6 @@ Public Class ReportFenster
         End Try
         If _report Is Nothing Then
             Me.Hide()
-            ' Closed once Show is done: a Close inside Load makes Show throw on Mono.
-            Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
             Exit Sub
         End If
 

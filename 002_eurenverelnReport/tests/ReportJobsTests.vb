@@ -123,8 +123,10 @@ Public Class ReportJobsTests
         Dim fehltRpt As String = Path.Combine(dir, "fehlt.rpt")
         Dim c As String = Ini("c.ini", fehltRpt, "preview", "nummer=1")
         Dim a As String = Ini("a.ini", Bericht(), "preview", "title=Bleibt")
+        Dim keinRpt As String = Datei("kein.rpt", "kein Bericht")
+        Dim d As String = Ini("d.ini", keinRpt, "preview", "nummer=2")
         Dim meldungen As Integer = 0
-        ' Closes the message box the program shows for the missing report.
+        ' Closes the message boxes the program shows for the failed reports.
         Dim uhr As New System.Windows.Forms.Timer With {.Interval = 200}
         AddHandler uhr.Tick, Sub()
                                  For Each f As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) Not TypeOf x Is ReportFenster AndAlso Not TypeOf x Is MainForm).ToList()
@@ -137,13 +139,14 @@ Public Class ReportJobsTests
         OeffneNeuenReportAusIni(c)
         OeffneNeuenReportAusIni(fehltIni)
         OeffneNeuenReportAusIni(a)
+        OeffneNeuenReportAusIni(d)
         uhr.Stop()
         Application.DoEvents()
 
-        Assert.Equal(1, meldungen)
-        Assert.Null(Fenster("Ausgabe " & c))
-        Assert.NotNull(Fenster("Bleibt"))
+        Assert.Equal(2, meldungen)
+        Assert.Equal({"Bleibt"}, Application.OpenForms.OfType(Of ReportFenster)().Select(Function(f) f.Text))
         Assert.Contains(":" & fehltRpt, Log())
+        Assert.Contains(":" & keinRpt, Log())
         Assert.Contains("INI Datei fehlt: " & fehltIni, Log())
     End Sub
 

@@ -158,23 +158,24 @@ namespace eu.renverel.regkassacmd.Tests
             Assert.Equal(new[] { "", "" }, Lines(unknown));
         }
 
-        private string Bon(string format, string printer, string kassaid, string qr, string copies)
+        private string Bon(string format, string printer, string kassaid, string qr, string copies, string ausfall = "0")
         {
             return Write("bon.txt", format, printer, "57", "Zahnarztpraxis", "Dr. Muster", "Rechnung", "Hauptstraße 1", "", "1010 Wien", "", "", "",
                 "Ordination Dr. Maria Muster", "Hauptstraße 1, 1010 Wien", "01 234 56 78", "0", kassaid, "57", "01.04.2016 10:15", "123", "Beleg Nr.", "Zahnreinigung",
-                "10,00", "5,50", "0,00", "0,00", "0,00", qr, "Vielen Dank", "für Ihren Besuch", "", "", "", "", "Bitte bewahren Sie den Beleg auf", "", "", "0", "7", copies);
+                "10,00", "5,50", "0,00", "0,00", "0,00", qr, "Vielen Dank", "für Ihren Besuch", "", "", "", "", "Bitte bewahren Sie den Beleg auf", "", "", ausfall, "7", copies);
         }
 
         [Fact]
         public void PrintsReceiptCopiesOnTheNamedPrinter()
         {
+            // The A5 receipt is signed, the A4 one's signing failed: only the latter says so.
             string pdfs = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF");
             foreach (string format in new[] { "A5", "A4" })
             {
                 string kassaid = "KASSE-" + format + "-" + Guid.NewGuid().ToString("N").Substring(0, 6);
                 string qr = "_R1-AT1_" + kassaid + "_123_2016-04-01T10:15:00_10,00_5,50_0,00_0,00_0,00_haV+e5N9Pw4=_00001a2b_fk1w4Cs/Wb4=_U2lnbmF0dXI=";
                 DateTime start = DateTime.Now.AddSeconds(-1);
-                Program.Main(new[] { "/bon", Bon(format, "pdf", kassaid, qr, "2") });
+                Program.Main(new[] { "/bon", Bon(format, "pdf", kassaid, qr, "2", format == "A4" ? "1" : "0") });
 
                 string[] printed = new string[0];
                 for (int i = 0; i < 60 && printed.Length < 2; i++)
@@ -189,6 +190,7 @@ namespace eu.renverel.regkassacmd.Tests
                 Assert.Contains("10,00", text);
                 Assert.Contains("5,50", text);
                 Assert.Contains("Bitte bewahren Sie den Beleg auf", text);
+                Assert.Equal(format == "A4" ? new[] { "Sicherheitseinrichtung ausgefallen" } : new string[0], text.Split('\n').Select(l => l.Trim()).Where(l => l.Contains("ausgefallen")));
                 Assert.Contains(format == "A4" ? "595 x 842" : "420 x 595", Run("pdfinfo", "\"" + printed[0] + "\"").Replace("594", "595").Replace("841", "842"));
                 string png = Path.Combine(dir, format);
                 Run("pdftoppm", "-r 300 -png -singlefile \"" + printed[0] + "\" \"" + png + "\"");

@@ -15,6 +15,8 @@
 //               A line that is only a byte[] column's place draws the image there; its :fmt is the
 //               width in 1/100 inch (default: its pixel size, at most the page width).
 //               A TAB splits a line into cells: two cells = left, right; three = left, centre, right.
+//               A line that starts with {?Table.column} shows, without that mark, only when that
+//               column of the first row is true (a Boolean column); otherwise it takes no room.
 //   Any other line, or no [layout], makes the file unreadable: Load throws.
 //
 // ReportClass (a typed report): the subclass overrides ResourceName with the file name of its embedded
@@ -117,6 +119,8 @@ namespace CrystalDecisions.CrystalReports.Engine
                 float lineHeight = font.GetHeight(g);
                 foreach (string line in layout)
                 {
+                    Match shown = Regex.Match(line, @"^\{\?(\w+)\.(\w+)\}");
+                    if (shown.Success && !true.Equals(ColumnValue(shown.Groups[1].Value, shown.Groups[2].Value))) continue;
                     Match place = Regex.Match(line.Trim(), @"^\{(\w+)\.(\w+)(?::(\d+))?\}$");
                     byte[] bytes = place.Success ? ColumnValue(place.Groups[1].Value, place.Groups[2].Value) as byte[] : null;
                     if (bytes != null)
@@ -130,7 +134,7 @@ namespace CrystalDecisions.CrystalReports.Engine
                         }
                         continue;
                     }
-                    string[] cells = line.Split('\t');
+                    string[] cells = line.Substring(shown.Length).Split('\t');
                     for (int i = 0; i < cells.Length && i < 3; i++)
                     {
                         string text = Fill(cells[i]);
