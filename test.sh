@@ -4,7 +4,7 @@ set -euo pipefail
 cd "$(dirname "$0")"
 export MONO_IOMAP=all
 
-packages="mono-complete xvfb xauth gcc libx11-dev sqlite3 openssl cups printer-driver-cups-pdf poppler-utils zbar-tools locales curl ca-certificates"
+packages="mono-complete xvfb xauth gcc libx11-dev sqlite3 openssl cups printer-driver-cups-pdf poppler-utils zbar-tools locales curl ca-certificates fonts-dejavu-core"
 missing=""
 for p in $packages; do
   dpkg -s "$p" >/dev/null 2>&1 || missing="$missing $p"

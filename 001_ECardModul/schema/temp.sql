@@ -1,6 +1,6 @@
 -- Temp database of the workstation (%temp%\d2temp<Behandler>.mdb), SQLite for the Jet stand-in
 -- (stubs/jet). Jet types: LONG/INTEGER as INT, Yes/No as BOOLEAN (-1/0, never NULL), Date/Time
--- as DATETIME.
+-- as DATETIME. Number columns that the program leaves out of a new patient have Access's default 0.
 CREATE TABLE IF NOT EXISTS leser (
     readerid TEXT,
     hostid TEXT,
@@ -57,13 +57,13 @@ CREATE TABLE IF NOT EXISTS patienten (
     patientsvnr TEXT,
     flaggelöscht BOOLEAN NOT NULL DEFAULT 0,
     abgabeam DATETIME,
-    scheintyp INT,
-    sonderscheintyp INT,
+    scheintyp INT DEFAULT 0,
+    sonderscheintyp INT DEFAULT 0,
     scheinvorhanden BOOLEAN NOT NULL DEFAULT 0,
     zuzahlungsbefreit BOOLEAN NOT NULL DEFAULT 0,
     erwerbsart TEXT,
-    kassenr INT,
-    kassenland INT,
+    kassenr INT DEFAULT 0,
+    kassenland INT DEFAULT 0,
     versicherternr INT,
     versicherterverwand INT,
     behandlungvorquartale INT,

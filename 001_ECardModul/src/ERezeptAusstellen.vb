@@ -360,8 +360,6 @@ Public Class ERezeptAusstellen
             verord.handelsname = med.handelsname
             verord.heilmittelart = "ASP"
             verord.packungsanzahl = "1"
-            If Me.MedikamentMIRCheckBox.Checked Then verord.mir = "true"
-            If Me.MedikamentNurTagesbedarfCheckBox.Checked Then verord.auseinzelungTagesbedarf = "true"
             Select Case DosierungComboBox.SelectedIndex
                 Case 1, 2
                 Case 3, 4

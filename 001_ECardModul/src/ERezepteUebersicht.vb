@@ -99,7 +99,7 @@ Public Class ERezepteUebersicht
                     Rezepte.Remove(rez)
                     RezeptListView.Items.RemoveAt(index)
                 Catch ex As Exception
-                    WriteLogFile("Exception loesche " + Results(index).rezId)
+                    WriteLogFile("Exception loesche " + RezeptListView.Items(index).SubItems(1).Text)
                 End Try
             End If
         End If
@@ -122,7 +122,7 @@ Public Class ERezepteUebersicht
                         MsgBox("Leider ist das PDF für dieses Rezept nicht mehr abrufbar!", MsgBoxStyle.Exclamation, "Rezept öffnen")
                     End If
                 Catch ex As Exception
-                    WriteLogFile("Exception loesche " + Results(index).rezId)
+                    WriteLogFile("Exception loesche " + RezeptListView.Items(index).SubItems(1).Text)
                 End Try
             End If
         End If

@@ -1,20 +1,14 @@
-Imports System.Diagnostics
 Imports System.Text.RegularExpressions
 
 ' The module against the e-card appliance's stand-in (stubs/gina, on $GINA_PORT, default 8443):
-' card polling (Misc.TickTack_Tick) and the service managers (InitGINAManagers). The practice's
-' only reader is LESER2; the tests put their own cards in and pull them. Needs MONO_IOMAP=all,
-' sqlite3 (practice.sh) and an X display.
+' card polling (Misc.TickTack_Tick, the timer that InitialisiereModul starts) and the service
+' managers (InitGINAManagers). The practice's only reader is LESER2; the tests put their own cards
+' in and pull them. Needs MONO_IOMAP=all, sqlite3 (practice.sh) and an X display.
 <Collection("Globals")>
 Public Class GinaTests
     Implements IDisposable
     Private Const Leser As String = "LESER2"
     Private ReadOnly praxis As New Praxis(Leser)
-
-    ' The practice (see Praxis.vb) with both databases open.
-    Public Sub New()
-        praxis.OeffneDatenbanken()
-    End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         praxis.Dispose()
@@ -30,22 +24,20 @@ Public Class GinaTests
         Return Regex.Matches(praxis.Log(), "check " & Leser & " ").Count
     End Function
 
-    ' The host stand-in and the module as their own processes; returns once the module polls.
-    Private Sub StarteModul()
+    ' The host stand-in's windows; returns once the module polls the empty reader.
+    Private Sub StarteHost()
         Bediene("pull?reader=" & Leser)
         praxis.Host("run")
         Assert.True(Warte(Function() praxis.Ausgabe(" window ").Length = 4), "the host's windows")
-        Dim modul As Process = praxis.Modul()
-        Assert.True(Warte(Function() modul.HasExited OrElse Abfragen() >= 2), "the module polls " & Leser)
-        Assert.False(modul.HasExited)
+        Assert.True(Warte(Function() Abfragen() >= 2), "the module polls " & Leser)
     End Sub
 
     <Fact>
     Public Sub ECard_PutIntoTheReader_CreatesOnePatientAndSendsItsCommands()
-        StarteModul()
+        StarteHost()
         Bediene("insert?reader=" & Leser & "&card=berger")
         Assert.True(Warte(Function() Befehle().Length = 3), "commands for WZIM, KART, BEHA")
-        Dim patnr As String = Assert.Single(Spalte("SELECT patnr FROM patienten WHERE patientsvnr='1234120380'"))
+        Dim patnr As String = Assert.Single(Spalte("SELECT patnr FROM patienten WHERE patientsvnr=?", "1234120380"))
         Assert.Equal({"BEHA <- *ECRDSEEK " & patnr, "KART <- *ECRDSEEK " & patnr, "WZIM <- *ADD " & patnr}, Befehle())
         ' The second time the card is read, the patient is found, not created again.
         Bediene("pull?reader=" & Leser)
@@ -53,13 +45,13 @@ Public Class GinaTests
         Assert.True(Warte(Function() Abfragen() >= n + 2), "the module polls the empty reader")
         Bediene("insert?reader=" & Leser & "&card=berger")
         Assert.True(Warte(Function() Befehle().Length = 6), "the commands again")
-        Assert.Equal({patnr}, Spalte("SELECT patnr FROM patienten WHERE patientsvnr='1234120380'"))
+        Assert.Equal({patnr}, Spalte("SELECT patnr FROM patienten WHERE patientsvnr=?", "1234120380"))
         Assert.Equal({Leser & " 1 " & patnr, Leser & " 1 " & patnr}, Spalte("SELECT readerid,cardtype,patnr FROM ecards"))
     End Sub
 
     <Fact>
     Public Sub EmptyReader_CreatesNoPatientAndSendsNothing()
-        StarteModul()
+        StarteHost()
         Dim n As Integer = Abfragen()
         Assert.True(Warte(Function() Abfragen() >= n + 3), "the module keeps polling")
         Assert.Empty(Befehle())

@@ -2,20 +2,30 @@ Imports System.Data
 Imports System.Windows.Forms
 
 ' Consultations in an online dialog with the e-card appliance's stand-in (see PraxisMitDialog in
-' Praxis.vb). Needs MONO_IOMAP=all, sqlite3 and an X display.
+' Praxis.vb): fetched for a day on the host's KONS, recorded in the dialog's window. Needs MONO_IOMAP=all, sqlite3 and an X display.
 <Collection("Globals")>
 Public Class KonsultationTests
     Inherits PraxisMitDialog
 
+    ' KONS with the day, sent by the host stand-in to the module's window; returns once the host's
+    ' windows have received the n-th REFRESH each.
+    Private Sub KonsVomHost(tag As Date, n As Integer)
+        praxis.Host("send ECRD ""KONS " & tag.ToString("dd.MM.yyyy") & """")
+        Assert.True(Warte(Function() praxis.Ausgabe(" <- REFRESH").Length = 4 * n), "REFRESH to WZIM, BEHA, KART, MAIN")
+    End Sub
+
     <Fact>
-    Public Sub FetchKonsultationen_ForADay_StoresItsConsultationsAndPatients_AndDeletesACancelledOne()
+    Public Sub Kons_FromTheHost_StoresThatDaysConsultationsAndPatients_DeletesACancelledOne_AndRefreshes()
+        praxis.Host("run")
+        Assert.True(Warte(Function() praxis.Ausgabe(" window ").Length = 4), "the host's windows")
         ' A day of its own, recorded as by another workstation: co-insured Lena Berger and Jürgen
         ' Müller (print name Mueller).
         Dim tag As Date = Date.Today.AddDays(-New Random().Next(30, 3000))
         Dim lena As String = Bediene("konsultation?svnr=3456220615&datum=" & tag.ToString("dd.MM.yyyy")).Split(" "c)(1).Trim()
         Dim mueller As String = Bediene("konsultation?svnr=5678101285&datum=" & tag.ToString("dd.MM.yyyy")).Split(" "c)(1).Trim()
 
-        Assert.True(FetchKonsultationen(dialogId, tag, tag, "", True))
+        KonsVomHost(tag, 1)
+        Assert.Equal({"BEHA <- REFRESH", "KART <- REFRESH", "MAIN <- REFRESH", "WZIM <- REFRESH"}, praxis.Ausgabe(" <- "))
         Dim pat As New Dictionary(Of String, DataRow)
         For Each z As DataRow In Zeilen("SELECT patnr, patientsvnr, patientnachname, patientvorname, patientgeburtsdatum, kassenr, versicherternr, versicherterverwand FROM patienten")
             pat(z("patientsvnr").ToString()) = z
@@ -23,17 +33,17 @@ Public Class KonsultationTests
         Assert.Equal("Berger Lena 20150622 1 9", pat("3456220615")("patientnachname") & " " & pat("3456220615")("patientvorname") & " " & pat("3456220615")("patientgeburtsdatum") & " " & pat("3456220615")("kassenr") & " " & pat("3456220615")("versicherterverwand"))
         Assert.Equal(pat("1234120380")("patnr"), pat("3456220615")("versicherternr"))
         Assert.Equal("Mueller Jürgen 4", pat("5678101285")("patientnachname") & " " & pat("5678101285")("patientvorname") & " " & pat("5678101285")("kassenr"))
-        Dim kons = Zeilen("SELECT patnr, kassenr, behandlungsdatum, svnummerabgeleitet FROM konsultation WHERE konsultationsid='" & lena & "'")
+        Dim kons = Zeilen("SELECT patnr, kassenr, behandlungsdatum, svnummerabgeleitet FROM konsultation WHERE konsultationsid=?", lena)
         Assert.Equal(1, kons.Count)
         Assert.Equal(pat("3456220615")("patnr"), kons(0)("patnr"))
         Assert.Equal(tag, CDate(kons(0)("behandlungsdatum")))
         Assert.Equal("1234120380", kons(0)("svnummerabgeleitet"))
-        Assert.Equal(1, Zeilen("SELECT patnr FROM konsultation WHERE konsultationsid='" & mueller & "' AND kassenr=4").Count)
+        Assert.Equal(1, Zeilen("SELECT patnr FROM konsultation WHERE konsultationsid=? AND kassenr=4", mueller).Count)
 
         Bediene("storno?id=" & mueller)
-        Assert.True(FetchKonsultationen(dialogId, tag, tag, "", True))
-        Assert.Equal(0, Zeilen("SELECT patnr FROM konsultation WHERE konsultationsid='" & mueller & "'").Count)
-        Assert.Equal(1, Zeilen("SELECT patnr FROM konsultation WHERE konsultationsid='" & lena & "'").Count)
+        KonsVomHost(tag, 2)
+        Assert.Equal(0, Zeilen("SELECT patnr FROM konsultation WHERE konsultationsid=?", mueller).Count)
+        Assert.Equal(1, Zeilen("SELECT patnr FROM konsultation WHERE konsultationsid=?", lena).Count)
     End Sub
 
     <Fact>
@@ -59,7 +69,7 @@ Public Class KonsultationTests
         End Using
         globalBeendeModul = False
         ' Claim type G at code 40: the patient's insurer is the one with kuerzel SVA2.
-        Dim kons = Zeilen("SELECT k.konsultationsid, p.kassenr FROM konsultation k, patienten p WHERE k.patnr=p.patnr AND p.patientsvnr='4567300158' AND k.kassenr=41")
+        Dim kons = Zeilen("SELECT k.konsultationsid, p.kassenr FROM konsultation k, patienten p WHERE k.patnr=p.patnr AND p.patientsvnr=? AND k.kassenr=41", "4567300158")
         Assert.Equal(1, kons.Count)
         Assert.Equal(41, CInt(kons(0)("kassenr")))
         Dim suche As New KSE.suchFilter With {.datumVon = Date.Today.ToString("dd.MM.yyyy"), .datumBis = Date.Today.ToString("dd.MM.yyyy"), .SVNummer = "4567300158"}

@@ -7,24 +7,36 @@ Imports System.Threading.Tasks
 Imports System.Windows.Forms
 
 ' A practice folder for one test, made by stubs/host/practice.sh (needs sqlite3, and MONO_IOMAP=all:
-' the module joins "\" into its paths), with the module's globals as InitialisiereModul sets them
-' there; the module and the host stand-in (stubs/host) as processes of their own in it. Dispose
-' ends them, pulls the card of the practice's reader, drops the service managers, closes the
-' databases and deletes the folder.
+' the module joins "\" into its paths). The module starts on it in this process as Form1_Load
+' starts it: in the practice's data root, with the temp folder and COMPUTERNAME that practice.sh
+' prints, through InitialisiereModul (databases, doctor-number check, hidden window with its card
+' polling timer, ini entries). With alsProzess the module runs only as a process of its own
+' (Modul()), and this process just reads its ini files and log. The host stand-in (stubs/host)
+' runs as a process of its own. Dispose ends the processes, pulls the card of the practice's
+' reader, ends the module as closing its window does (BeendeModul) and deletes the folder.
 Friend Class Praxis
     Implements IDisposable
     Private Shared ReadOnly Repo As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", ".."))
+    ' Mono: the SOAP clients that InitGINAManagers makes switch the configuration to System.Web's,
+    ' which without an entry assembly (a test run) finds no file; the REZ2 client reads its
+    ' endpoint through it. Konfiguration() puts this process's own back.
+    Private Shared ReadOnly KonfigurationsFeld As FieldInfo = Type.GetType("System.Configuration.ConfigurationManager, System.Configuration, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a").GetField("configSystem", BindingFlags.NonPublic Or BindingFlags.Static)
+    Private Shared ReadOnly EigeneKonfiguration As Object = KonfigurationsFeld.GetValue(Nothing)
     Friend ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "ecrd-praxis-" & Guid.NewGuid().ToString("N"))
     Private ReadOnly Leser As String
+    Private ReadOnly AlsProzess As Boolean
     Private ReadOnly Umgebung As New Dictionary(Of String, String)
     Private ReadOnly Ausgaben As New List(Of String)
     Private ReadOnly Prozesse As New List(Of Process)
 
     ' practice.sh's settings that are given: READER_ID, COMPUTERNAME, GINA_PORT, ARZT_VPNR.
-    Friend Sub New(Optional leser As String = Nothing, Optional rechner As String = Nothing, Optional port As String = Nothing, Optional vpnr As String = Nothing)
+    Friend Sub New(Optional leser As String = Nothing, Optional rechner As String = Nothing, Optional port As String = Nothing, Optional vpnr As String = Nothing, Optional alsProzess As Boolean = False)
         Assert.True(Environment.GetEnvironmentVariable("MONO_IOMAP") = "all", "run with MONO_IOMAP=all")
         Me.Leser = leser
+        Me.AlsProzess = alsProzess
         Dim psi As New ProcessStartInfo("bash", """" & Path.Combine(Repo, "stubs", "host", "practice.sh") & """ """ & Root & """") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        ' Not the environment of an earlier practice in this process.
+        psi.EnvironmentVariables.Remove("COMPUTERNAME")
         If leser IsNot Nothing Then psi.EnvironmentVariables("READER_ID") = leser
         If rechner IsNot Nothing Then psi.EnvironmentVariables("COMPUTERNAME") = rechner
         If port IsNot Nothing Then psi.EnvironmentVariables("GINA_PORT") = port
@@ -36,23 +48,23 @@ Friend Class Praxis
             p.WaitForExit()
             Assert.Equal(0, p.ExitCode)
         End Using
-        globalPath = Path.Combine(Root, "W:", "Dental2000")
-        globalTempDirectory = Umgebung("temp")
-        globalHostName = Umgebung("COMPUTERNAME")
-        globalMeineKennung = "ECRD"
-        globalBehandler = ReadProfile("Modules", "Behandler", "", False)
-        globalLocalIniPath = globalPath & "\Lokal\Dental2000" & globalBehandler & "_" & globalHostName & ".ini"
-        globalWindowMessage = RegisterWindowMessage("Dental2000WindowMessageNumber")
+        If alsProzess Then
+            ' Where the module's process keeps its ini files and log.
+            globalPath = Path.Combine(Root, "W:", "Dental2000")
+            globalHostName = Umgebung("COMPUTERNAME")
+            globalBehandler = ReadProfile("Modules", "Behandler", "", False)
+            globalLocalIniPath = globalPath & "\Lokal\Dental2000" & globalBehandler & "_" & globalHostName & ".ini"
+        Else
+            For Each kv In Umgebung
+                Environment.SetEnvironmentVariable(kv.Key, kv.Value)
+            Next
+            Directory.SetCurrentDirectory(Root)
+            InitialisiereModul(New ECardModul(), "ECRD")
+        End If
     End Sub
 
-    ' Opens both databases of the practice as InitialisiereModul does (the connection class is the
-    ' module's own, so it is made through its assembly).
-    Friend Sub OeffneDatenbanken()
-        Dim verbindung As Type = GetType(Globals).Assembly.GetType("System.Data.OleDb.OleDbConnection")
-        globalDB = Activator.CreateInstance(verbindung, "provider=microsoft.jet.oledb.4.0;data source=" & ReadProfile("ECRD", "DatabasePath", "", False))
-        globalDB.Open()
-        globalTempDB = Activator.CreateInstance(verbindung, "provider=microsoft.jet.oledb.4.0;data source=" & globalTempDirectory & "\d2temp" & globalBehandler & ".mdb")
-        globalTempDB.Open()
+    Friend Shared Sub Konfiguration()
+        KonfigurationsFeld.SetValue(Nothing, EigeneKonfiguration)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -61,11 +73,17 @@ Friend Class Praxis
             p.Dispose()
         Next
         If Leser IsNot Nothing Then Bediene("pull?reader=" & Leser)
+        If Not AlsProzess Then
+            aMiscWindow.TickTack.Enabled = False
+            Warte(Function() Not globalInTickEvent, 30)
+            BeendeModul()
+        End If
         ginaServiceManager = Nothing : ginaBaseManager = Nothing : ginaKseManager = Nothing
         ginaAuthManager = Nothing : ginaFdasManager = Nothing : ginaForget4Now = False
         globalReaderCards.Clear()
-        If globalDB IsNot Nothing Then globalDB.Close() : globalDB = Nothing
-        If globalTempDB IsNot Nothing Then globalTempDB.Close() : globalTempDB = Nothing
+        globalOCard.Clear()
+        Konfiguration()
+        Directory.SetCurrentDirectory(Path.GetTempPath())
         Directory.Delete(Root, True)
     End Sub
 
@@ -112,34 +130,19 @@ Friend Class Praxis
     End Function
 End Class
 
-' Base of the test classes that work in an online dialog: a practice (host PC3, reader LESER3),
-' its databases open and the globals set as InitialisiereModul sets them, the service managers as
-' InitGINAManagers makes them, and an addressed dialog (ORD-1, TB-11) of the o-card in LESER3, as
-' CreateGinaDialog opens it. Dispose closes the dialog and the practice.
+' Base of the test classes that work in an online dialog: a practice (host PC3, reader LESER3)
+' with the module started on it, and the dialog that the o-card in LESER3 opens (PIN 1234, ORD-1,
+' TB-11, Fachgebiet 21). Then the card polling stops: the tests put their own cards into LESER3.
+' Dispose closes the dialog and the practice.
 Public MustInherit Class PraxisMitDialog
     Implements IDisposable
-    Private ReadOnly praxis As New Praxis("LESER3", "PC3")
+    Friend ReadOnly praxis As New Praxis("LESER3", "PC3")
     Protected ReadOnly dialogId As String
 
     Protected Sub New()
-        praxis.OeffneDatenbanken()
-        globalVPNr = ReadGlobalSetup("ArztVPNR")
-        globalEcardModuleForm = New ECardModul()
-        globalMainForm = globalEcardModuleForm
-        ginaServiceManager = Nothing
-        ginaForget4Now = False
-        ' Mono: the SOAP clients switch the configuration to System.Web's, which without an entry
-        ' assembly (a test run) finds no file; the REZ2 client reads its endpoint through it.
-        Dim konfiguration As FieldInfo = Type.GetType("System.Configuration.ConfigurationManager, System.Configuration, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a").GetField("configSystem", BindingFlags.NonPublic Or BindingFlags.Static)
-        Dim vorher As Object = konfiguration.GetValue(Nothing)
-        InitGINAManagers()
-        konfiguration.SetValue(Nothing, vorher)
-        Assert.NotNull(ginaKseManager)
-
-        Bediene("insert?reader=LESER3&card=ocard")
-        Dim token As String = Karte("{""sigType"":""vp"",""pin"":""1234""}").cardToken
-        dialogId = CObj(ginaAuthManager).authenticateDialog(token, New AUTH.produktInfo With {.herstellerId = "HERSTELLER_ID", .produktId = 53, .produktIdSpecified = True, .produktVersion = "1.4"}, "Pelretec", True, True).dialogId
-        CObj(ginaAuthManager).setDialogAddress(dialogId, "ORD-1", "TB-11", Nothing, Nothing, Nothing)
+        dialogId = Anmelden("1234", "(ORD-1) Vertragszahnaerztin (TB-11)", "(21)")
+        Assert.NotEqual("", dialogId)
+        Praxis.Konfiguration()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -175,20 +178,60 @@ Friend Module GinaPraxis
         End Using
     End Function
 
-    ' The temp database's rows for sql; Spalte: each row's values joined by blanks.
-    Friend Function Zeilen(sql As String) As DataRowCollection
-        Return OpenRecordset(globalTempDB, sql, 0).Tables(0).Rows
+    ' The o-card put into LESER3 while the module polls it (Misc.TickTack_Tick): the PIN window
+    ' answered with pin and "merken", then the ordination window with the entry holding ordi and
+    ' the Fachgebiet window with the one holding fach, each with "Verwenden". Returns once that
+    ' poll has ended, with the polling stopped: the id of the dialog stored ("" if none).
+    Friend Function Anmelden(pin As String, ordi As String, fach As String) As String
+        Dim beantwortet As Boolean = False
+        Using antwort As New Timer With {.Interval = 200}
+            AddHandler antwort.Tick, Sub()
+                                         Dim p As PinEinabe = Application.OpenForms.OfType(Of PinEinabe)().FirstOrDefault(Function(x) x.Visible)
+                                         If p IsNot Nothing Then
+                                             p.PIN.Text = pin
+                                             p.PinMerken.Checked = True
+                                             p.Verwenden.PerformClick()
+                                             beantwortet = True
+                                         End If
+                                         Dim f As Form = Application.OpenForms.OfType(Of WaehleOrdinationID)().FirstOrDefault(Function(x) x.Visible)
+                                         If f Is Nothing Then Return
+                                         Dim liste As ComboBox = f.Controls(If(f.Controls("Liste").Enabled, "Liste", "ListeFG"))
+                                         Dim teil As String = If(liste.Name = "Liste", ordi, fach)
+                                         liste.SelectedItem = liste.Items.Cast(Of String)().FirstOrDefault(Function(s) s.Contains(teil))
+                                         CType(f.Controls("Verwenden"), Button).PerformClick()
+                                     End Sub
+            antwort.Start()
+            Bediene("insert?reader=LESER3&card=ocard")
+            Assert.True(Warte(Function() beantwortet AndAlso Not globalInTickEvent), "the PIN window and the dialog's poll")
+        End Using
+        aMiscWindow.TickTack.Enabled = False
+        Warte(Function() Not globalInTickEvent)
+        Return If(Spalte("SELECT dialogid FROM dialoge").SingleOrDefault(), "")
     End Function
 
-    Friend Function Spalte(sql As String) As String()
-        Dim ds As DataSet = OpenRecordset(globalTempDB, sql)
-        Dim werte As String() = ds.Tables(0).Rows.Cast(Of DataRow)().Select(Function(z) String.Join(" ", z.ItemArray)).ToArray()
-        CloseRecordset(ds)
-        Return werte
+    ' The temp database's rows for sql, its "?" bound to werte in order (through the module's
+    ' own OleDb classes); Spalte: each row's values joined by blanks.
+    Friend Function Zeilen(sql As String, ParamArray werte() As Object) As DataRowCollection
+        Dim abfrage As Object = Activator.CreateInstance(GetType(Globals).Assembly.GetType("System.Data.OleDb.OleDbDataAdapter"), sql, globalTempDB)
+        For Each w As Object In werte
+            abfrage.SelectCommand.Parameters.AddWithValue("?", w)
+        Next
+        Dim ds As New DataSet()
+        abfrage.Fill(ds)
+        Return ds.Tables(0).Rows
+    End Function
+
+    Friend Function Spalte(sql As String, ParamArray werte() As Object) As String()
+        Return Zeilen(sql, werte).Cast(Of DataRow)().Select(Function(z) String.Join(" ", z.ItemArray)).ToArray()
     End Function
 
     ' Pumps this thread's window messages until the condition holds or the seconds have passed.
+    ' The module's timer ticks and other Async Subs continue in this message loop as under
+    ' Application.Run, not in xunit's context, which would hold the test's end until they are done.
     Friend Function Warte(bedingung As Func(Of Boolean), Optional sekunden As Integer = 60) As Boolean
+        If Not TypeOf Threading.SynchronizationContext.Current Is WindowsFormsSynchronizationContext Then
+            Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+        End If
         Dim bis As DateTime = Now.AddSeconds(sekunden)
         Do Until bedingung()
             If Now > bis Then Return False

@@ -14,15 +14,23 @@ Public Class RezeptTests
         Return Activator.CreateInstance(GetType(Globals).Assembly.GetType("ECardModul.REZ2.RezServiceClient"))
     End Function
 
-    <Fact>
-    Public Sub Ausstellen_StoresThePrescription_WritesItsKonsultationRowAndItsPdf()
-        ' Sabine Huber as the practice knows her (ÖGK Niederösterreich), her e-card in LESER3.
-        Using p As Process = Process.Start(New ProcessStartInfo("sqlite3", """" & globalTempDirectory & "/d2temp" & globalBehandler & ".mdb"" ""INSERT INTO patienten (patnr, patientnachname, patientvorname, patientsex, patientgeburtsdatum, patientsvnr, kassenr, versicherternr, versicherterverwand) VALUES (7, 'Huber', 'Sabine', 2, 19910705, '2345050791', 2, 7, 0)""") With {.UseShellExecute = False})
-            p.WaitForExit()
+    ' The text of a PDF (pdftotext from poppler-utils).
+    Private Function PdfText(datei As String) As String
+        Using p As Process = Process.Start(New ProcessStartInfo("pdftotext", """" & datei & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Return p.StandardOutput.ReadToEnd()
         End Using
+    End Function
+
+    <Fact>
+    Public Sub Ausstellen_ForAPatientKnownOnlyFromHerECard_StoresThePrescription_WritesItsKonsultationRowAndItsPdf()
+        ' Mag. Sabine Huber's e-card in LESER3: the practice knows her only from it, as the card
+        ' polling creates her (CheckAndCreatePatNr).
         Bediene("insert?reader=LESER3&card=huber")
-        Using fenster As New ERezeptAusstellen With {.PatNr = 7, .MeineDialogId = dialogId, .MeineOrdiId = "ORD-1", .Fachgebiet = "21", .CardToken = Karte("{""vpnr"":""123456""}").cardToken}
+        Dim ecard As BaseCard = Karte("{""vpnr"":""123456""}")
+        Dim patnr As Integer = CheckAndCreatePatNr(ecard)
+        Using fenster As New ERezeptAusstellen With {.PatNr = patnr, .MeineDialogId = dialogId, .MeineOrdiId = "ORD-1", .Fachgebiet = "21", .CardToken = ecard.cardToken}
             fenster.Show()
+            Assert.Equal("Sabine, Huber, 2345050791, 0", Feld(fenster, "PatientInfoLabel").Text)
             Feld(fenster, "MedSucheText").Text = "aspirin"
             Klick(fenster, "MedSuchenButten")
             Assert.Equal("ASPIRIN 500MG TABL | ST | 20 | 3310001", Feld(fenster, "MedikamenteListBox").Text)
@@ -36,11 +44,11 @@ Public Class RezeptTests
 
         Dim zeile As DataRow = Zeilen("SELECT * FROM konsultation")(0)
         Dim id As String = zeile("konsultationsid").ToString()
-        Assert.Equal("7 2 RZ RZ 2345050791 " & id & " 123456", zeile("patnr") & " " & zeile("kassenr") & " " & zeile("konsultationsartcode") & " " & zeile("behandlungsfallcode") & " " & zeile("svnummer") & " " & zeile("txnnummer") & " " & zeile("vpnummer"))
+        Assert.Equal(patnr & " 0 RZ RZ 2345050791 " & id & " 123456", zeile("patnr") & " " & zeile("kassenr") & " " & zeile("konsultationsartcode") & " " & zeile("behandlungsfallcode") & " " & zeile("svnummer") & " " & zeile("txnnummer") & " " & zeile("vpnummer"))
         Assert.Equal(Date.Today, CDate(zeile("behandlungsdatum")))
-        Dim pdf As String = Text.Encoding.GetEncoding("iso-8859-1").GetString(File.ReadAllBytes(Directory.GetFiles(globalTempDirectory, "Rezept-" & id & "-*.pdf").Single()))
-        Assert.StartsWith("%PDF", pdf)
+        Dim pdf As String = PdfText(Directory.GetFiles(globalTempDirectory, "Rezept-" & id & "-*.pdf").Single())
         Assert.Contains("e-Rezept " & id, pdf)
+        Assert.Contains("Patient: Mag. Sabine Huber", pdf)
         Assert.Contains("1 x ASPIRIN 500MG TABL", pdf)
         Assert.Contains("Dosierung: 1 Stück Morgens, 2 Stück Nachts", pdf)
         Dim gespeichert As Object = Rez().verordnerERezeptRezIdAbfragen(dialogId, id, False)
@@ -74,7 +82,7 @@ Public Class RezeptTests
             ' Stored as a consultation, a cancelled prescription is an 'RS' row.
             KonsultationSpeichern(0, 5, zeile.Tag)
         End Using
-        Assert.Equal("RS", Zeilen("SELECT konsultationsartcode FROM konsultation WHERE konsultationsid='" & id & "'")(0)(0))
+        Assert.Equal("RS", Zeilen("SELECT konsultationsartcode FROM konsultation WHERE konsultationsid=?", id)(0)(0))
     End Sub
 
 End Class

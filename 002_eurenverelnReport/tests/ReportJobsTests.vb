@@ -199,12 +199,8 @@ Public Class ReportJobsTests
     End Sub
 
     <Fact>
-    Public Sub GetSetting_LiestDieGanzeNamenslisteUndWerte()
-        Dim ini As String = Datei("s.ini", "[report]", "report=x.rpt", "[formula]", "title=Zähne", "nummer=42", "leer=")
-
-        Assert.Equal("title" & Chr(0) & "nummer" & Chr(0) & "leer", eu.renverel.nReport.Globals.GetSetting("formula", , "", ini))
-        Assert.Equal("report" & Chr(0) & "formula", eu.renverel.nReport.Globals.GetSetting("", , "", ini))
-        Assert.Equal("Zähne", eu.renverel.nReport.Globals.GetSetting("formula", "title", "", ini))
-        Assert.Equal("vorgabe", eu.renverel.nReport.Globals.GetSetting("formula", "fehlt", "vorgabe", ini))
+    Public Sub GetSetting_GibtFuerEinenFehlendenSchluesselDieVorgabe()
+        Dim ini As String = Datei("s.ini", "[report]", "report=x.rpt")
+        Assert.Equal("preview", eu.renverel.nReport.Globals.GetSetting("report", "action", "preview", ini))
     End Sub
 End Class

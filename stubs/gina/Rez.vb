@@ -11,12 +11,10 @@ Public Module Rez
 
     Function MedikamentenSuche(op As XElement) As XElement
         OpenDialog(V(op, "dialogId"), True)
-        Dim pzn As String = V(op, "pzn"), name As String = V(op, "handelsname"), zul As String = V(op, "zulassungsnummer")
-        If String.IsNullOrEmpty(pzn) AndAlso String.IsNullOrEmpty(name) AndAlso String.IsNullOrEmpty(zul) Then Throw Fault("REZ-00020", "Kein Suchkriterium angegeben")
+        Dim name As String = V(op, "handelsname")
+        If String.IsNullOrEmpty(name) Then Throw Fault("REZ-00020", "Kein Suchkriterium angegeben")
         Dim nurWw As Boolean = V(op, "nurWechselwirkungsrelevant") = "true"
-        Dim found = Cat.<drugs>.<drug>.Where(Function(x) (String.IsNullOrEmpty(pzn) OrElse x.@pzn = pzn) AndAlso
-                                                     (String.IsNullOrEmpty(name) OrElse x.@name.Contains(name, StringComparison.OrdinalIgnoreCase)) AndAlso
-                                                     (String.IsNullOrEmpty(zul) OrElse x.@zulassung = zul) AndAlso (Not nurWw OrElse x.@ww = "true"))
+        Dim found = Cat.<drugs>.<drug>.Where(Function(x) x.@name.Contains(name, StringComparison.OrdinalIgnoreCase) AndAlso (Not nurWw OrElse x.@ww = "true"))
         Return <r:medikamentenSucheResponse><r:return><%= From x In found Select
                                                           <r:arzeimittel><r:handelsname><%= x.@name %></r:handelsname><r:packungseinheit><%= x.@einheit %></r:packungseinheit>
                                                               <r:packungsgroesse><%= x.@groesse %></r:packungsgroesse><r:pzn><%= x.@pzn %></r:pzn>
@@ -69,11 +67,7 @@ Public Module Rez
         If V(s, "bis") IsNot Nothing AndAlso Not Date.TryParseExact(V(s, "bis"), "dd.MM.yyyy", Nothing, Globalization.DateTimeStyles.None, bis) Then Throw Fault("REZ-00021", "Datum bis ungültig")
         Dim found = Rezepte.Where(Function(x) x.Vp Is d.Vp AndAlso x.Datum >= von AndAlso x.Datum <= bis AndAlso
                                       (V(s, "svnr") Is Nothing OrElse x.Patient.@svnr = V(s, "svnr")) AndAlso
-                                      (V(s, "ordinationsId") Is Nothing OrElse x.Ord.@id = V(s, "ordinationsId")) AndAlso
-                                      (V(s, "rezid") Is Nothing OrElse x.RezId = V(s, "rezid").ToUpper()) AndAlso
-                                      (V(s, "kvt") Is Nothing OrElse x.Kvt = V(s, "kvt")) AndAlso
-                                      (V(s, "rezeptart") Is Nothing OrElse x.Rezeptart = V(s, "rezeptart")) AndAlso
-                                      (V(s, "nurStornierbar") <> "true" OrElse Not x.StorniertAm.HasValue))
+                                      (V(s, "ordinationsId") Is Nothing OrElse x.Ord.@id = V(s, "ordinationsId")))
         Return <r:selbsterstellteERezepteSuchenResponse><r:return><%= From x In found Select
                                                                       <r:eRezeptVerordnerReferenz><r:ausstellungsdatum><%= D8(x.Datum) %></r:ausstellungsdatum><r:kvt><%= x.Kvt %></r:kvt>
                                                                           <r:patientVorname><%= x.Patient.@vorname %></r:patientVorname><r:patientZuname><%= x.Patient.@nachname %></r:patientZuname>

@@ -172,10 +172,11 @@ Public Module Readers
                 End If
             End If
             j("titel") = If(holder.@titel, "")
+            j("titelLatin1") = If(holder.@titel, "")
             j("vorname") = holder.@vorname
             j("vornameLatin1") = holder.@vorname
             j("nachname") = holder.@nachname
-            j("nachnameLatin1") = holder.@nachname
+            j("nachnameLatin1") = If(holder.@druckNachname, holder.@nachname)
             j("geburtsdatum") = holder.@geburtsdatum
             j("geschlecht") = If(holder.@geschlecht, If(holder.@anrede = "F", "W", "M"))
             Return JsonSerializer.Serialize(j)

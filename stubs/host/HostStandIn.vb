@@ -24,9 +24,10 @@ Public Module HostStandIn
     Private Nummer As Integer = 0
 
     Function Main(args() As String) As Integer
-        ' The practice folder, the temp folder and the local ini as the module's InitialisiereModul finds them.
+        ' The practice folder, the temp folder and the local ini as the module's InitialisiereModul finds them;
+        ' started by the module (ProgramPath), it already runs in the practice folder.
         Dim praxis As String = CurDir()
-        If LCase$(Left$(praxis, Len("W:\Dental2000"))) <> LCase$("W:\Dental2000") Then
+        If LCase$(Left$(praxis, Len("W:\Dental2000"))) <> LCase$("W:\Dental2000") AndAlso Not LCase$(Replace(praxis, "\", "/")).EndsWith("w:/dental2000") Then
             ChDir("W:\Dental2000")
             praxis = CurDir()
         End If

@@ -4,7 +4,8 @@
 # into W:\Dental2000, which Mono reads as that relative folder) with the shared ini
 # Dental2000.ini and Lokal/, the main database, and temp/ with the workstation's temp database,
 # both made from 001_ECardModul/schema/*.sql for the Jet stand-in (stubs/jet).
-# Settings rows (ArztVPNR, arztvorname, arztnachname, GinaBoxAdresse = 127.0.0.1:$GINA_PORT),
+# Settings rows (ArztVPNR, arztvorname, arztnachname, GinaBoxAdresse = 127.0.0.1:$GINA_PORT, and the
+# same address for the REZ2 endpoint in the built module's ECardModul.exe.config),
 # the readers of this host, the insurers and one patient. Safe to run again.
 # usage: stubs/host/practice.sh <data root>
 #   env: COMPUTERNAME (default PRAXIS1), GINA_PORT (8443), ARZT_VPNR (123456), READER_ID (LESER1)
@@ -59,6 +60,11 @@ INSERT OR REPLACE INTO kassen (kassenr, kuerzel, abrechnungscode, AbrechnungsBun
 INSERT OR IGNORE INTO patienten (patnr, patientnachname, patientvorname, patientsex, patientgeburtsdatum, patientsvnr, kassenr, versicherternr, versicherterverwand)
   VALUES (1, 'Muster', 'Anna', 2, 19800101, '1237010180', 1, 1, 0);
 SQL
+
+# The installation points the built module's prescription service (REZ2 endpoint in
+# ECardModul.exe.config) at the appliance, as GinaBoxAdresse above.
+config="$schema/../src/bin/Debug/net48/ECardModul.exe.config"
+[ ! -f "$config" ] || sed -i "s#https://[^/\"]*/rez/wcf#https://127.0.0.1:$port/rez/wcf#" "$config"
 
 echo "export MONO_IOMAP=all"
 echo "export temp=$root/temp"
