@@ -58,6 +58,7 @@ Public Class DatumsBereich
 
     Private Sub DatumsBereich_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         CenterToScreen()
+        Abbruch.CausesValidation = False
         VonDatum.Focus()
         If globalBehandler <> "" Then Me.Text = globalBehandler + ":" + Text
     End Sub
