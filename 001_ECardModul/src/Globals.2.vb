@@ -139,7 +139,6 @@ Try_Again:
             Select Case db.State
                 Case ConnectionState.Broken
                     db.Close()
-                    db = Nothing
                     GoTo Try_Again
                 Case ConnectionState.Closed
                     db.Open()
