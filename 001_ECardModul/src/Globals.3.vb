@@ -251,24 +251,32 @@ Partial Module Globals
                             ' Specialties are requested only after the address has been set for
                             ' this dialog.
                             If addressSet Then
-                                Dim baseProperties As BASE.baseProperty() = ginaBaseManager.getFachgebieteByOrdId(dialogid, ordiId, taetigId)
-                                For Each fg As BASE.baseProperty In baseProperties
-                                    nfrm.ListeFG.Items.Add(fg.text & " (" & fg.code & ")")
-                                Next
-                                nfrm.ListeFG.Enabled = True
-                                If nfrm.ListeFG.Items.Count > 0 Then nfrm.ListeFG.SelectedIndex = 0
-                                nfrm.Liste.Enabled = False
-                                ' The same form is shown a second time. The location list is
-                                ' locked and only the specialty list is active, which turns the
-                                ' form into a two-step choice.
-                                If nfrm.ShowDialog = DialogResult.OK Then
-                                    zeile = CStr(nfrm.ListeFG.Items(nfrm.ListeFG.SelectedIndex))
-                                    ' The specialty code is taken from the first bracketed pair of
-                                    ' "text (code)", so a bracket inside the display text changes
-                                    ' the extracted code.
-                                    pos1 = InStr(zeile, "(")
-                                    pos2 = InStr(pos1, zeile, ")")
-                                    fachgebietid = Mid(zeile, pos1 + 1, pos2 - pos1 - 1)
+                                Dim baseProperties As BASE.baseProperty() = Nothing
+                                Try
+                                    baseProperties = ginaBaseManager.getFachgebieteByOrdId(dialogid, ordiId, taetigId)
+                                Catch ex As Exception
+                                    DumpStack(ex)
+                                    ExceptionGINACode(ex, ginaLastErrorCode, ginaLastErrorInt, ginaLastErrorMsg)
+                                End Try
+                                If baseProperties IsNot Nothing Then
+                                    For Each fg As BASE.baseProperty In baseProperties
+                                        nfrm.ListeFG.Items.Add(fg.text & " (" & fg.code & ")")
+                                    Next
+                                    nfrm.ListeFG.Enabled = True
+                                    If nfrm.ListeFG.Items.Count > 0 Then nfrm.ListeFG.SelectedIndex = 0
+                                    nfrm.Liste.Enabled = False
+                                    ' The same form is shown a second time. The location list is
+                                    ' locked and only the specialty list is active, which turns the
+                                    ' form into a two-step choice.
+                                    If nfrm.ShowDialog = DialogResult.OK Then
+                                        zeile = CStr(nfrm.ListeFG.Items(nfrm.ListeFG.SelectedIndex))
+                                        ' The specialty code is taken from the first bracketed pair of
+                                        ' "text (code)", so a bracket inside the display text changes
+                                        ' the extracted code.
+                                        pos1 = InStr(zeile, "(")
+                                        pos2 = InStr(pos1, zeile, ")")
+                                        fachgebietid = Mid(zeile, pos1 + 1, pos2 - pos1 - 1)
+                                    End If
                                 End If
                             End If
                         End If
