@@ -147,7 +147,7 @@ Partial Module Globals
                         gebdumv = Integer.Parse(Mid(personv.geburtsdatum, 7, 4)) * 10000 _
                         + Integer.Parse(Mid(personv.geburtsdatum, 4, 2)) * 100 _
                         + Integer.Parse(Left(personv.geburtsdatum, 2))
-                    Else
+                    ElseIf Len(personv.svNummer) >= 10 Then
                         ' Without a birth date, the date is taken from the insured number:
                         ' characters 5–6 are the day, 7–8 the month and 9–10 the two-digit year.
                         ' That year is placed in the 2000s, or in the 1900s if that would be after
@@ -164,7 +164,7 @@ Partial Module Globals
                         gebdumifsvnra = Integer.Parse(Mid(persona.geburtsdatum, 7, 4)) * 10000 _
                         + Integer.Parse(Mid(persona.geburtsdatum, 4, 2)) * 100 _
                         + Integer.Parse(Left(persona.geburtsdatum, 2))
-                    Else
+                    ElseIf Len(persona.svNummer) >= 10 Then
                         gebdumifsvnra = 2000 + Integer.Parse(Mid(persona.svNummer, 9, 2))
                         If gebdumifsvnra > Now.Year Then gebdumifsvnra = gebdumifsvnra - 100
                         gebdumifsvnra = (gebdumifsvnra * 10000 _
@@ -470,7 +470,7 @@ myEndeFetch:
                                     Catch ex1 As Exception
                                         DumpStack(ex1)
                                     End Try
-                                    bea.Dispose()
+                                    If bea IsNot Nothing Then bea.Dispose()
                                     bea = Nothing
                                 End Try
                             End If
@@ -550,7 +550,7 @@ myEndeFetch:
                 Catch ex1 As Exception
                     DumpStack(ex1)
                 End Try
-                ear2.Dispose()
+                If ear2 IsNot Nothing Then ear2.Dispose()
                 ear2 = Nothing
             End Try
             ' Written even when the update failed.
