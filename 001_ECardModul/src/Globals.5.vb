@@ -191,7 +191,8 @@ Partial Module Globals
                 Catch ex1 As Exception
                     DumpStack(ex1, )
                 End Try
-                abtrans.Dispose() : abtrans = Nothing
+                If (abtrans IsNot Nothing) Then abtrans.Dispose()
+                abtrans = Nothing
             End Try
         End If
     End Sub
@@ -273,7 +274,8 @@ Partial Module Globals
             Catch ex1 As Exception
                 DumpStack(ex1, )
             End Try
-            anlTrans.Dispose() : anlTrans = Nothing
+            If (anlTrans IsNot Nothing) Then anlTrans.Dispose()
+            anlTrans = Nothing
         End Try
 
         Return success
@@ -307,7 +309,8 @@ Partial Module Globals
             Catch ex1 As Exception
                 DumpStack(ex1, )
             End Try
-            updTrans.Dispose() : updTrans = Nothing
+            If (updTrans IsNot Nothing) Then updTrans.Dispose()
+            updTrans = Nothing
         End Try
 
     End Sub
@@ -342,7 +345,8 @@ Partial Module Globals
             Catch ex1 As Exception
                 DumpStack(ex1, )
             End Try
-            updTrans.Dispose() : updTrans = Nothing
+            If (updTrans IsNot Nothing) Then updTrans.Dispose()
+            updTrans = Nothing
         End Try
 
     End Sub
