@@ -352,12 +352,14 @@ Partial Module Globals
                     Dim out As String
                     out = ""
 
+                    Dim client As HttpClient = Nothing
+                    Dim responseR As HttpResponseMessage = Nothing
                     Try
-                        Dim client As New HttpClient
+                        client = New HttpClient
                         Dim urlR As String = "https://services.ecard.sozialversicherung.at/crs/1/readers"
 
                         WriteLogFile("send " & urlR)
-                        Dim responseR As HttpResponseMessage = Await client.GetAsync(urlR)
+                        responseR = Await client.GetAsync(urlR)
                         If IsObject(responseR) Then
                             out = Await responseR.Content.ReadAsStringAsync()
                             WriteLogFile("received " & out)
@@ -394,6 +396,9 @@ Partial Module Globals
                         ' A failed reader list only records the error. Client setup below still
                         ' runs.
                         ExceptionGINACode(ex, ginaLastErrorCode, ginaLastErrorInt, ginaLastErrorMsg)
+                    Finally
+                        If responseR IsNot Nothing Then responseR.Dispose()
+                        If client IsNot Nothing Then client.Dispose()
                     End Try
 
                 End If
