@@ -49,6 +49,7 @@ Partial Module Globals
                     If ginaUseCRS AndAlso globalCRSIpMaps.Count > 0 AndAlso globalCRSIpMaps.ContainsKey(readerId) Then
                         WriteLogFile("globalCRSIpMaps " & readerId)
                         entry = globalCRSIpMaps.Item(readerId)
+                        retBaseCard = Nothing
                         If Not entry Is Nothing Then
                             WriteLogFile("globalCRSIpMaps check " & entry.ToString)
                             Try
@@ -82,6 +83,11 @@ Partial Module Globals
                             Catch ex As Exception
                                 WriteLogFile("check NOT OK on " & readerId)
                                 ExceptionGINACode(ex, ginaLastErrorCode, ginaLastErrorInt, ginaLastErrorMsg)
+                            Finally
+                                If client IsNot Nothing Then client.Dispose()
+                                client = Nothing
+                                If retResponseMessage IsNot Nothing Then retResponseMessage.Dispose()
+                                retResponseMessage = Nothing
                             End Try
                         End If
                     Else
@@ -109,6 +115,11 @@ Partial Module Globals
                         Catch ex As Exception
                             WriteLogFile("check NOT OK on " & readerId)
                             ExceptionGINACode(ex, ginaLastErrorCode, ginaLastErrorInt, ginaLastErrorMsg)
+                        Finally
+                            If client IsNot Nothing Then client.Dispose()
+                            client = Nothing
+                            If retResponseMessage IsNot Nothing Then retResponseMessage.Dispose()
+                            retResponseMessage = Nothing
                         End Try
                     End If
 
