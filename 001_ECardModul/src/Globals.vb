@@ -116,7 +116,7 @@ Partial Module Globals
         resultURL = IIf(https, "https://", "http://")
         resultURL = resultURL + host
         If i2 = 0 Then
-            resultURL = resultURL + "/" + url
+            resultURL = resultURL + "/"
         Else
             resultURL = resultURL + Mid$(url, i2)
         End If
