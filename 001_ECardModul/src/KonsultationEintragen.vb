@@ -175,8 +175,12 @@ Public Class KonsultationEintragen
                     'Kassa
                     KassenCbx.Items.Add(New ComboBoxItem("automatisch", "0"))
                     KassenCbx.Enabled = True
-                    _svtPropertyList = ginaFdasManager.getSVTs()
-                    For Each vSvt As FDAS.svtProperty In _svtPropertyList
+                    Try
+                        _svtPropertyList = ginaFdasManager.getSVTs()
+                    Catch ex As Exception
+                        DumpStack(ex)
+                    End Try
+                    For Each vSvt As FDAS.svtProperty In If(_svtPropertyList, New FDAS.svtProperty() {})
                         KassenCbx.Items.Add(New ComboBoxItem(vSvt.kurzbezeichnung & " (" & vSvt.code & ")", vSvt.code))
                     Next
                     KassenCbx.SelectedIndex = 0
@@ -230,7 +234,7 @@ Public Class KonsultationEintragen
                     RezeptSuchen.Enabled = True
                     RezeptAusstellen.Enabled = True
                 Else
-                    _SchrittImDialog = 2
+                    If _SchrittImDialog > 2 Then _SchrittImDialog = 2
                     SVNRTbx.Text = Nothing
                     KartenInfoTbx.Text = Nothing
                     PruefenBtn.Enabled = False
@@ -443,8 +447,9 @@ Public Class KonsultationEintragen
                 WriteLogFile("globalCRSIpMaps check " & vLeaser.ToString)
                 Dim vRequest As String = Nothing
 
+                Dim vHttpClient As New System.Net.Http.HttpClient
+                Dim vResponse As System.Net.Http.HttpResponseMessage = Nothing
                 Try
-                    Dim vHttpClient As New System.Net.Http.HttpClient
                     ' The status request carries the SVNR typed for an o-card. For any other card
                     ' it carries globalVPNr.
                     If vCard.cardType = "o-card" Then
@@ -459,7 +464,7 @@ Public Class KonsultationEintragen
                         vUrlToSend = "https://" & vLeaser.ip & "/gino/v2/status"
                     End If
                     WriteLogFile("send " & vUrlToSend & " " & vRequest)
-                    Dim vResponse As System.Net.Http.HttpResponseMessage = Await vHttpClient.PostAsync(vUrlToSend, New System.Net.Http.StringContent(vRequest, System.Text.Encoding.UTF8, "application/json"))
+                    vResponse = Await vHttpClient.PostAsync(vUrlToSend, New System.Net.Http.StringContent(vRequest, System.Text.Encoding.UTF8, "application/json"))
 
                     ' Any response replaces the cached card with the one parsed from the reply,
                     ' and an empty body leaves vCard as Nothing. If the request throws, vCard
@@ -478,13 +483,17 @@ Public Class KonsultationEintragen
                 Catch ex As Exception
                     WriteLogFile("check NOT OK on " & MeinKartenLeser)
                     ExceptionGINACode(ex, ginaLastErrorCode, ginaLastErrorInt, ginaLastErrorMsg)
+                Finally
+                    If vResponse IsNot Nothing Then vResponse.Dispose()
+                    If vHttpClient IsNot Nothing Then vHttpClient.Dispose()
                 End Try
             End If
         Else
             Dim vRequest As String = Nothing
 
+            Dim vHTTPClient As New System.Net.Http.HttpClient
+            Dim vResponse As System.Net.Http.HttpResponseMessage = Nothing
             Try
-                Dim vHTTPClient As New System.Net.Http.HttpClient
                 If vCard.cardType = "o-card" Then
                     vRequest = "{ ""svnr"":""" & SVNRTbx.Text & """ }"
                 Else
@@ -493,7 +502,7 @@ Public Class KonsultationEintragen
 
                 Dim vUrlToSend As String = "https://" & ginaHostIPAddress & "/lanccr/v1/" & MeinKartenLeser & "/status"
                 WriteLogFile("send " & vUrlToSend & " " & vRequest)
-                Dim vResponse As System.Net.Http.HttpResponseMessage = Await vHTTPClient.PostAsync(vUrlToSend, New System.Net.Http.StringContent(vRequest, System.Text.Encoding.UTF8, "application/json"))
+                vResponse = Await vHTTPClient.PostAsync(vUrlToSend, New System.Net.Http.StringContent(vRequest, System.Text.Encoding.UTF8, "application/json"))
 
                 If IsObject(vResponse) Then
                     vCard = Nothing
@@ -508,6 +517,9 @@ Public Class KonsultationEintragen
             Catch ex As Exception
                 WriteLogFile("check NOT OK on " & MeinKartenLeser)
                 ExceptionGINACode(ex, ginaLastErrorCode, ginaLastErrorInt, ginaLastErrorMsg)
+            Finally
+                If vResponse IsNot Nothing Then vResponse.Dispose()
+                If vHTTPClient IsNot Nothing Then vHTTPClient.Dispose()
             End Try
         End If
 
@@ -672,7 +684,7 @@ Public Class KonsultationEintragen
                                 'Anzeige
                                 vSvtName = vKonsu.konsultationsBeleg.leistungsSvtCode
                                 ' If the code is not in the SVT list, the code itself is shown.
-                                For Each vSvt As FDAS.svtProperty In _svtPropertyList
+                                For Each vSvt As FDAS.svtProperty In If(_svtPropertyList, New FDAS.svtProperty() {})
                                     If vSvt.code = vSvtName Then
                                         vSvtName = vSvt.kurzbezeichnung
                                         Exit For
@@ -729,6 +741,9 @@ Public Class KonsultationEintragen
     ''' </summary>
     Private Async Sub RezeptAusstellen_Click(sender As Object, e As EventArgs) Handles RezeptAusstellen.Click
         Dim vCard As BaseCard
+        If MeinKartenLeser = "" OrElse Not globalReaderCards.ContainsKey(MeinKartenLeser) Then
+            Return
+        End If
         vCard = globalReaderCards(MeinKartenLeser)
 
         Dim TmpDataSet As DataSet = Nothing
@@ -747,8 +762,9 @@ Public Class KonsultationEintragen
                 Dim vRequest As String = Nothing
 
                 ' Create a request using a URL that can receive a post.   
+                Dim vHttpClient As New System.Net.Http.HttpClient
+                Dim vResponse As System.Net.Http.HttpResponseMessage = Nothing
                 Try
-                    Dim vHttpClient As New System.Net.Http.HttpClient
                     If vCard.cardType = "o-card" Then
                         vRequest = "{ ""svnr"":""" & SVNRTbx.Text & """ }"
                     Else
@@ -760,7 +776,7 @@ Public Class KonsultationEintragen
                         vUrlToSend = "https://" & vLeaser.ip & "/gino/v2/status"
                     End If
                     WriteLogFile("send " & vUrlToSend & " " & vRequest)
-                    Dim vResponse As System.Net.Http.HttpResponseMessage = Await vHttpClient.PostAsync(vUrlToSend, New System.Net.Http.StringContent(vRequest, System.Text.Encoding.UTF8, "application/json"))
+                    vResponse = Await vHttpClient.PostAsync(vUrlToSend, New System.Net.Http.StringContent(vRequest, System.Text.Encoding.UTF8, "application/json"))
 
                     If IsObject(vResponse) Then
                         vCard = Nothing
@@ -780,14 +796,18 @@ Public Class KonsultationEintragen
                     ExceptionGINACode(ex, ginaLastErrorCode, ginaLastErrorInt, ginaLastErrorMsg)
                     '----------------------------------------------------------------------------------------------------
 
+                Finally
+                    If vResponse IsNot Nothing Then vResponse.Dispose()
+                    If vHttpClient IsNot Nothing Then vHttpClient.Dispose()
                 End Try
             End If
         Else
             Dim vRequest As String = Nothing
 
             ' Create a request using a URL that can receive a post.   
+            Dim vHTTPClient As New System.Net.Http.HttpClient
+            Dim vResponse As System.Net.Http.HttpResponseMessage = Nothing
             Try
-                Dim vHTTPClient As New System.Net.Http.HttpClient
                 If vCard.cardType = "o-card" Then
                     vRequest = "{ ""svnr"":""" & SVNRTbx.Text & """ }"
                 Else
@@ -796,7 +816,7 @@ Public Class KonsultationEintragen
 
                 Dim vUrlToSend As String = "https://" & ginaHostIPAddress & "/lanccr/v1/" & MeinKartenLeser & "/status"
                 WriteLogFile("send " & vUrlToSend & " " & vRequest)
-                Dim vResponse As System.Net.Http.HttpResponseMessage = Await vHTTPClient.PostAsync(vUrlToSend, New System.Net.Http.StringContent(vRequest, System.Text.Encoding.UTF8, "application/json"))
+                vResponse = Await vHTTPClient.PostAsync(vUrlToSend, New System.Net.Http.StringContent(vRequest, System.Text.Encoding.UTF8, "application/json"))
 
                 If IsObject(vResponse) Then
                     vCard = Nothing
@@ -816,6 +836,9 @@ Public Class KonsultationEintragen
                 ExceptionGINACode(ex, ginaLastErrorCode, ginaLastErrorInt, ginaLastErrorMsg)
                 '----------------------------------------------------------------------------------------------------
 
+            Finally
+                If vResponse IsNot Nothing Then vResponse.Dispose()
+                If vHTTPClient IsNot Nothing Then vHTTPClient.Dispose()
             End Try
         End If
 

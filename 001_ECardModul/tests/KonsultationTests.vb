@@ -49,10 +49,15 @@ Public Class KonsultationTests
     <Fact>
     Public Sub Konsultation_InTheDialogWindow_ShowsAFaultThenIsStoredAndComesBackInTheNextGetKonsultationsdaten()
         Bediene("insert?reader=LESER3&card=gruber")
-        globalReaderCards("LESER3") = Karte("{""vpnr"":""123456""}")
+        ' The reader shows no card yet while the window waits for the Fachgruppe.
+        globalReaderCards("LESER3") = New BaseCard
         Using fenster As New KonsultationEintragen With {.MeineDialogId = dialogId, .MeineOrdiId = "ORD-1", .MeineTaetigkeitId = "TB-11", .MeinFachgebietId = "21", .MeinKartenLeser = "LESER3"}
             fenster.Show()
+            Feld(fenster, "KartenInfoTbx").Text = "-"
+            Assert.True(Warte(Function() Feld(fenster, "KartenInfoTbx").Text = ""), "a tick that finds no card")
             Feld(fenster, "FachgruppeCbx").SelectedIndex = 1
+            Assert.True(Feld(fenster, "KonsulArtCbx").Items.Count > 1, "the consultation types of the Fachgruppe")
+            globalReaderCards("LESER3") = Karte("{""vpnr"":""123456""}")
             Feld(fenster, "KonsulArtCbx").SelectedIndex = 1
             Assert.True(Warte(Function() Feld(fenster, "SVNRTbx").Text = "4567300158"), "the e-card's SV number")
             ' Josef Gruber is insured with the SVS (40), not with ÖGK Niederösterreich (12).
