@@ -82,6 +82,8 @@ Public Class ReportFenster
 
             Dim fieldName As String = Strings.Left(allFields, nextIndex - 1).Trim
             allFields = Mid(allFields, nextIndex + 1)
+            Dim formula As FormulaFieldDefinition = FindFormula(fieldName)
+            If formula Is Nothing Then Continue Do
             Dim fieldValue As String = GetSetting("formula", fieldName, "", _iniFile).Trim
 
             ' sind alles zahlen
@@ -96,7 +98,7 @@ Public Class ReportFenster
             Next
             ' wenn nur zahlen, setze so wie der, sonst mit hochkommata drum
             If allDigits Then
-                _report.DataDefinition.FormulaFields.Item(fieldName).Text = fieldValue ' Werte ...
+                formula.Text = fieldValue ' Werte ...
             Else
                 ' Only a non-numeric title sets the window caption and the logged title.
                 If LCase(fieldName) = "title" Then
@@ -105,7 +107,7 @@ Public Class ReportFenster
                 End If
                 ' Inner quotes are doubled, so it's becomes 'it''s'.
                 fieldValue = "'" & fieldValue.Replace("'", "''") & "'"
-                _report.DataDefinition.FormulaFields.Item(fieldName).Text = fieldValue
+                formula.Text = fieldValue
             End If
 
         Loop
@@ -124,5 +126,13 @@ Public Class ReportFenster
         MainForm.AddLogLine(sAction & " " & sTitle & " " & sReportDatei)
 
     End Sub
+
+    Private Function FindFormula(name As String) As FormulaFieldDefinition
+        If name = "" Then Return Nothing
+        For Each f As FormulaFieldDefinition In _report.DataDefinition.FormulaFields
+            If String.Equals(f.Name, name, StringComparison.OrdinalIgnoreCase) Then Return f
+        Next
+        Return Nothing
+    End Function
 
 End Class

@@ -84,10 +84,12 @@ Public Class ReportJobsTests
     Public Sub R1_JedesIniZeigtSeinenReportMitFormelnUndServern()
         Dim rpt As String = Bericht()
         Dim a As String = Ini("a.ini", rpt, "preview", "title=Zähne putzen", "nummer=42", "name=it's")
-        Dim b As String = Ini("b.ini", rpt, "preview", "nummer=7")
+        Dim b As String = Ini("b.ini", rpt, "preview", "nummer=7", "fehlt=1")
+        Dim c As String = Ini("c.ini", rpt, "preview")
 
         OeffneNeuenReportAusIni(a)
         OeffneNeuenReportAusIni(b)
+        OeffneNeuenReportAusIni(c)
 
         Dim ra As ReportDocument = Fenster("Zähne putzen").ReportAnsicht.ReportSource
         Assert.Equal("'Zähne putzen'", Formel(ra, "title"))
@@ -98,6 +100,7 @@ Public Class ReportJobsTests
         Assert.Equal("7", Formel(rb, "nummer"))
         Assert.Equal("'ohne'", Formel(rb, "title"))
         Assert.Equal({"db1", "db2", "preise"}, rb.Database.Tables.Select(Function(t) t.LogOnInfo.ConnectionInfo.ServerName))
+        Assert.Equal("0", Formel(Fenster("Ausgabe " & c).ReportAnsicht.ReportSource, "nummer"))
         Assert.Contains("preview Zähne putzen " & rpt, Log())
         Assert.Contains("preview  " & rpt, Log())
     End Sub

@@ -262,10 +262,12 @@ namespace CrystalDecisions.CrystalReports.Engine
         public FormulaFieldDefinitions FormulaFields { get; }
     }
 
-    public class FormulaFieldDefinitions
+    public class FormulaFieldDefinitions : System.Collections.IEnumerable
     {
         private readonly IList<FormulaFieldDefinition> fields;
         internal FormulaFieldDefinitions(IList<FormulaFieldDefinition> fields) { this.fields = fields; }
+
+        public System.Collections.IEnumerator GetEnumerator() { return fields.GetEnumerator(); }
 
         public FormulaFieldDefinition this[string name]
         {
