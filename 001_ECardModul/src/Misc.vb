@@ -149,9 +149,10 @@ Public Class Misc
 
                                     WriteLogFile("globalCRSIpMaps check " & actCRSIp.ToString, "TickTack_Tick")
 
+                                    Dim bClient As New System.Net.Http.HttpClient()
+                                    Dim response As System.Net.Http.HttpResponseMessage = Nothing
                                     Try
                                         actBaseCard = Nothing
-                                        Dim bClient As New System.Net.Http.HttpClient()
                                         Dim sendCr As String = "{ ""vpnr"" : """ & globalVPNr & """ }"
                                         Dim actUrl As String = "https://" & actCRSIp.ip & "/lanccr/v1/" & actReaderId & "/status"
                                         If actCRSIp.type = "GINO" Then
@@ -160,7 +161,7 @@ Public Class Misc
 
                                         Dim back As String = ""
                                         WriteLogFile("send " & actUrl, "TickTack_Tick")
-                                        Dim response As System.Net.Http.HttpResponseMessage = Await bClient.PostAsync(actUrl, New System.Net.Http.StringContent(sendCr, System.Text.Encoding.UTF8, "application/json"))
+                                        response = Await bClient.PostAsync(actUrl, New System.Net.Http.StringContent(sendCr, System.Text.Encoding.UTF8, "application/json"))
                                         If IsObject(response) Then
                                             back = Await response.Content.ReadAsStringAsync()
                                             WriteLogFile("got " & back, "TickTack_Tick")
@@ -175,18 +176,22 @@ Public Class Misc
                                     Catch ex As Exception
                                         WriteLogFile("check NOT OK on " & actReaderId, "TickTack_Tick")
                                         ExceptionGINACode(ex, ginaLastErrorCode, ginaLastErrorInt, ginaLastErrorMsg)
+                                    Finally
+                                        If response IsNot Nothing Then response.Dispose()
+                                        If bClient IsNot Nothing Then bClient.Dispose()
                                     End Try
                                 End If
 
                             Else
 
+                                Dim bClient As New System.Net.Http.HttpClient()
+                                Dim response As System.Net.Http.HttpResponseMessage = Nothing
                                 Try
                                     actBaseCard = Nothing
-                                    Dim bClient As New System.Net.Http.HttpClient()
                                     Dim sendCr As String = "{ ""vpnr"" : """ & globalVPNr & """ }"
                                     Dim actUrl As String = "https://" & ginaHostIPAddress & "/lanccr/v1/" & actReaderId & "/status"
                                     Dim back As String = ""
-                                    Dim response As System.Net.Http.HttpResponseMessage = Await bClient.PostAsync(actUrl, New System.Net.Http.StringContent(sendCr, System.Text.Encoding.UTF8, "application/json"))
+                                    response = Await bClient.PostAsync(actUrl, New System.Net.Http.StringContent(sendCr, System.Text.Encoding.UTF8, "application/json"))
                                     If IsObject(response) Then
                                         back = Await response.Content.ReadAsStringAsync()
                                         If Not String.IsNullOrWhiteSpace(back) Then
@@ -199,6 +204,9 @@ Public Class Misc
                                 Catch ex As Exception
                                     WriteLogFile("check NOT OK on " & actReaderId, "TickTack_Tick")
                                     ExceptionGINACode(ex, ginaLastErrorCode, ginaLastErrorInt, ginaLastErrorMsg)
+                                Finally
+                                    If response IsNot Nothing Then response.Dispose()
+                                    If bClient IsNot Nothing Then bClient.Dispose()
                                 End Try
                             End If
 
@@ -288,9 +296,10 @@ Public Class Misc
                                                         Dim actCRSIp As ReaderEntry = globalCRSIpMaps(actReaderId)
                                                         If Not actCRSIp Is Nothing Then
                                                             WriteLogFile("globalCRSIpMaps check " & actCRSIp.ToString, "TickTack_Tick")
+                                                            Dim bClient As New System.Net.Http.HttpClient()
+                                                            Dim response As System.Net.Http.HttpResponseMessage = Nothing
                                                             Try
                                                                 actBaseCard = Nothing
-                                                                Dim bClient As New System.Net.Http.HttpClient()
                                                                 Dim sendCr As String = "{ ""sigType"":""vp"", ""pin"":""" & PIN & """ }"
                                                                 Dim actUrl As String = "https://" & actCRSIp.ip & "/lanccr/v1/" & actReaderId & "/status"
                                                                 If actCRSIp.type = "GINO" Then
@@ -298,7 +307,7 @@ Public Class Misc
                                                                 End If
                                                                 Dim back As String = ""
                                                                 WriteLogFile("send " & actUrl, "TickTack_Tick")
-                                                                Dim response As System.Net.Http.HttpResponseMessage = Await bClient.PostAsync(actUrl, New System.Net.Http.StringContent(sendCr, System.Text.Encoding.UTF8, "application/json"))
+                                                                response = Await bClient.PostAsync(actUrl, New System.Net.Http.StringContent(sendCr, System.Text.Encoding.UTF8, "application/json"))
                                                                 If IsObject(response) Then
                                                                     back = Await response.Content.ReadAsStringAsync()
                                                                     WriteLogFile("got " & back, "TickTack_Tick")
@@ -313,19 +322,23 @@ Public Class Misc
                                                             Catch ex As Exception
                                                                 WriteLogFile("check NOT OK on " & actReaderId, "TickTack_Tick")
                                                                 ExceptionGINACode(ex, ginaLastErrorCode, ginaLastErrorInt, ginaLastErrorMsg)
+                                                            Finally
+                                                                If response IsNot Nothing Then response.Dispose()
+                                                                If bClient IsNot Nothing Then bClient.Dispose()
                                                             End Try
                                                         End If
 
                                                     Else
 
+                                                        Dim bClient As New System.Net.Http.HttpClient()
+                                                        Dim response As System.Net.Http.HttpResponseMessage = Nothing
                                                         Try
                                                             actBaseCard = Nothing
-                                                            Dim bClient As New System.Net.Http.HttpClient()
                                                             Dim sendCr As String = "{ ""sigType"":""vp"", ""pin"":""" & PIN & """ }"
                                                             Dim actUrl As String = "https://" & ginaHostIPAddress & "/lanccr/v1/" & actReaderId & "/status"
                                                             WriteLogFile("send " & actUrl, "TickTack_Tick")
                                                             Dim back As String = ""
-                                                            Dim response As System.Net.Http.HttpResponseMessage = Await bClient.PostAsync(actUrl, New System.Net.Http.StringContent(sendCr, System.Text.Encoding.UTF8, "application/json"))
+                                                            response = Await bClient.PostAsync(actUrl, New System.Net.Http.StringContent(sendCr, System.Text.Encoding.UTF8, "application/json"))
                                                             If IsObject(response) Then
                                                                 back = Await response.Content.ReadAsStringAsync()
                                                                 If Not String.IsNullOrWhiteSpace(back) Then
@@ -339,6 +352,9 @@ Public Class Misc
                                                         Catch ex As Exception
                                                             WriteLogFile("check NOT OK on " & actReaderId, "TickTack_Tick")
                                                             ExceptionGINACode(ex, ginaLastErrorCode, ginaLastErrorInt, ginaLastErrorMsg)
+                                                        Finally
+                                                            If response IsNot Nothing Then response.Dispose()
+                                                            If bClient IsNot Nothing Then bClient.Dispose()
                                                         End Try
                                                     End If
 
