@@ -3,7 +3,7 @@ Imports System.Drawing
 Imports System.Threading
 Imports CrystalDecisions.CrystalReports.Engine
 
-' The jobs of nReport (R1-R5) through its own code; the report files are the Crystal stand-in's text format.
+' The jobs of nReport through its own code; the report files are the Crystal stand-in's text format.
 Public Class ReportJobsTests
     Implements IDisposable
 
@@ -81,7 +81,7 @@ Public Class ReportJobsTests
     End Function
 
     <Fact>
-    Public Sub R1_JedesIniZeigtSeinenReportMitFormelnUndServern()
+    Public Sub JedesIniZeigtSeinenReportMitFormelnUndServern()
         Dim rpt As String = Bericht()
         Dim a As String = Ini("a.ini", rpt, "preview", "title=Zähne putzen", "nummer=42", "name=it's")
         Dim b As String = Ini("b.ini", rpt, "preview", "nummer=7", "fehlt=1")
@@ -106,7 +106,7 @@ Public Class ReportJobsTests
     End Sub
 
     <Fact>
-    Public Sub R2_PrintDrucktDieSeiteUndDieVorschauBleibt()
+    Public Sub PrintDrucktDieSeiteUndDieVorschauBleibt()
         Dim vorher As String() = Nothing
         Dim pdfs As String = Drucker(vorher)
         Dim rpt As String = Bericht()
@@ -121,7 +121,7 @@ Public Class ReportJobsTests
     End Sub
 
     <Fact>
-    Public Sub R3_FehlendeDateienWerdenGemeldetUndDieAnderenFensterBleiben()
+    Public Sub FehlendeDateienWerdenGemeldetUndDieAnderenFensterBleiben()
         Dim fehltIni As String = Path.Combine(dir, "fehlt.ini")
         Dim fehltRpt As String = Path.Combine(dir, "fehlt.rpt")
         Dim c As String = Ini("c.ini", fehltRpt, "preview", "nummer=1")
@@ -154,7 +154,7 @@ Public Class ReportJobsTests
     End Sub
 
     <Fact>
-    Public Sub R4_EinZweiterStartOeffnetImLaufendenProgramm()
+    Public Sub EinZweiterStartOeffnetImLaufendenProgramm()
         Dim vorher As String() = Nothing
         Dim pdfs As String = Drucker(vorher)
         Dim rpt As String = Bericht()
@@ -179,7 +179,7 @@ Public Class ReportJobsTests
     End Sub
 
     <Fact>
-    Public Sub R5_DasLogFensterOeffnetWoEsWarSonstMittig()
+    Public Sub DasLogFensterOeffnetWoEsWarSonstMittig()
         Dim erstes As New MainForm()
         erstes.Show()
         erstes.Location = New Point(210, 160)
