@@ -1113,8 +1113,7 @@ namespace eu.renverel.regkassacmd
         {
             byte[] imagebytes=null;
             QRCodeGenerator generator = new QRCodeGenerator();
-            QRCodeGenerator.ECCLevel tst = QRCodeGenerator.ECCLevel.Q;
-            QRCodeData codedata = generator.CreateQrCode(qrzeile, tst, false, false);
+            QRCodeData codedata = generator.CreateQrCode(qrzeile, QRCodeGenerator.ECCLevel.Q, false, false);
             QRCode objQRCode = new QRCode(codedata);
             // Each module is 20 pixels wide, including the quiet zone QRCoder adds. Example: a
             // 21-module code plus 4 modules of border on each side gives (21+8)*20 = 580 pixels
