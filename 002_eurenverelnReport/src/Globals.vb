@@ -65,10 +65,10 @@ Module Globals
 
         If (cmdArgs.Length > 0) Then
             For i As Integer = 0 To UBound(cmdArgs)
-                Dim payload As String = cmdArgs(i).ToString
+                Dim arg As String = cmdArgs(i)
                 ' Comparison ignores case; arguments not ending in ".ini" are skipped silently.
-                If (Right$(LCase$(payload), 4) = ".ini") Then
-                    OeffneNeuenReportAusIni(payload)
+                If (Right$(LCase$(arg), 4) = ".ini") Then
+                    OeffneNeuenReportAusIni(arg)
                 End If
             Next
         End If

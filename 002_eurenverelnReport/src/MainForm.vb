@@ -16,13 +16,11 @@ Public Class MainForm
         startLocation.X = My.Settings.LocationX
         startLocation.Y = My.Settings.LocationY
 
-        Dim bounds As Rectangle
         Dim fits As Boolean = False
         ' Only the saved top-left corner is checked; a point on no current screen, e.g. from a
         ' removed monitor, falls back to centering.
         For Each scr As Screen In Screen.AllScreens
-            bounds = scr.Bounds
-            If bounds.Contains(startLocation) Then
+            If scr.Bounds.Contains(startLocation) Then
                 fits = True
                 Exit For
             End If
