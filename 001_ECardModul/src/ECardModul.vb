@@ -64,10 +64,10 @@ Public Class ECardModul
                 End If
                 If (FetchKonsultationen(dialogid, oDate, oDateBis, "", False)) Then
 
-                    SendeBefehl(globalMainForm, "WZIM", "REFRESH", 0, 0)
-                    SendeBefehl(globalMainForm, "BEHA", "REFRESH", 0, 0)
-                    SendeBefehl(globalMainForm, "KART", "REFRESH", 0, 0)
-                    SendeBefehl(globalMainForm, "MAIN", "REFRESH", 0, 0)
+                    SendeBefehl(globalMainForm, "WZIM", "REFRESH", wfNormal, 0)
+                    SendeBefehl(globalMainForm, "BEHA", "REFRESH", wfNormal, 0)
+                    SendeBefehl(globalMainForm, "KART", "REFRESH", wfNormal, 0)
+                    SendeBefehl(globalMainForm, "MAIN", "REFRESH", wfNormal, 0)
                 Else
                     Call globalMainForm.Activate()
                     MsgBox("Leider ist bei der Abfrage ein Problem aufgetreten:" & vbNewLine & ginaLastErrorCode & vbNewLine & ginaLastErrorMsg, MsgBoxStyle.Critical)
@@ -303,16 +303,16 @@ Public Class ECardModul
                                 vonDatum = vonDatum.AddDays(1).Date
                             End While
 
-                            SendeBefehl(globalMainForm, "WZIM", "REFRESH", 0, 0)
-                            SendeBefehl(globalMainForm, "BEHA", "REFRESH", 0, 0)
-                            SendeBefehl(globalMainForm, "KART", "REFRESH", 0, 0)
-                            SendeBefehl(globalMainForm, "MAIN", "REFRESH", 0, 0)
+                            SendeBefehl(globalMainForm, "WZIM", "REFRESH", wfNormal, 0)
+                            SendeBefehl(globalMainForm, "BEHA", "REFRESH", wfNormal, 0)
+                            SendeBefehl(globalMainForm, "KART", "REFRESH", wfNormal, 0)
+                            SendeBefehl(globalMainForm, "MAIN", "REFRESH", wfNormal, 0)
                         ElseIf (FetchKonsultationen(dialogid, vonDatum, bisDatum, "", dlgDatumsBereich.TaeglicherDurchgang.Checked)) Then
 
-                            SendeBefehl(globalMainForm, "WZIM", "REFRESH", 0, 0)
-                            SendeBefehl(globalMainForm, "BEHA", "REFRESH", 0, 0)
-                            SendeBefehl(globalMainForm, "KART", "REFRESH", 0, 0)
-                            SendeBefehl(globalMainForm, "MAIN", "REFRESH", 0, 0)
+                            SendeBefehl(globalMainForm, "WZIM", "REFRESH", wfNormal, 0)
+                            SendeBefehl(globalMainForm, "BEHA", "REFRESH", wfNormal, 0)
+                            SendeBefehl(globalMainForm, "KART", "REFRESH", wfNormal, 0)
+                            SendeBefehl(globalMainForm, "MAIN", "REFRESH", wfNormal, 0)
                         Else
 
 

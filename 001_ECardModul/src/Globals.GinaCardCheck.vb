@@ -168,17 +168,17 @@ Partial Module Globals
                                     If wartezimmerFlag Then
                                         ' "#0" writes the id as a plain integer, so id 42 sends
                                         ' "ADD 42".
-                                        SendeBefehl(globalMainForm, "WZIM", "ADD " & ekg_patid.ToString("#0"), 5, 0)
+                                        SendeBefehl(globalMainForm, "WZIM", "ADD " & ekg_patid.ToString("#0"), wfOeffneModul Or wfAktiviereModul, 0)
                                         Thread.Sleep(500)
                                     End If
 
                                     If karteiFlag Then
-                                        SendeBefehl(globalMainForm, "KART", "ECRDSEEK " & ekg_patid.ToString("#0"), 5, 0)
+                                        SendeBefehl(globalMainForm, "KART", "ECRDSEEK " & ekg_patid.ToString("#0"), wfOeffneModul Or wfAktiviereModul, 0)
                                         Thread.Sleep(500)
                                     End If
 
                                     If behandlungFlag Then
-                                        SendeBefehl(globalMainForm, "BEHA", "ECRDSEEK " & ekg_patid.ToString("#0"), 5, 0)
+                                        SendeBefehl(globalMainForm, "BEHA", "ECRDSEEK " & ekg_patid.ToString("#0"), wfOeffneModul Or wfAktiviereModul, 0)
                                         Thread.Sleep(500)
                                     End If
                                 End If

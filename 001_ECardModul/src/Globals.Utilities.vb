@@ -199,7 +199,7 @@ Try_Again:
         If SingleApp = "1" Then
             ExtraKlick = True
             If empf <> "MAIN" Then
-                SendeBefehl(afrm, "MAIN", "REFRESH", 1, stufe + 1)
+                SendeBefehl(afrm, "MAIN", "REFRESH", wfOeffneModul, stufe + 1)
                 System.Threading.Thread.Sleep(1000)
             End If
         End If
@@ -214,7 +214,7 @@ Try_Again:
             ' versuche, das modul zum start zu überreden
             kmd = "TRANSFER " & Left$(empf, pos - 1) & " " & Mid$(empf, pos + 1) & " " & flags.ToString("#0") & " " & kmd
             empf = "MAIN"
-            flags = 1
+            flags = wfOeffneModul
         End If
         cMessageNummer = cMessageNummer + 1
         If cMessageNummer > 9999 Then
@@ -275,7 +275,7 @@ Try_Again:
                         retval = -1
                     End If
                 Else
-                    If (flags And 4) <> 0 Then
+                    If (flags And wfAktiviereModul) <> 0 Then
                         kmd = "*" & kmd
                     End If
                     ' The four-digit counter keeps file names apart until it wraps after 9999
@@ -300,12 +300,12 @@ Try_Again:
                 End If
             Else
                 ' kein fenster vorhanden
-                If (flags And 1) <> 0 Then
+                If (flags And wfOeffneModul) <> 0 Then
                     ziel = ReadProfile(IIf(ExtraKlick, "MAIN", empf), "ProgramPath", "", True)
                     If ziel <> "" Then
                         hwnd = 0
                         Try
-                            hwnd = Shell(ziel, IIf((flags And 4) <> 0, AppWinStyle.NormalFocus, AppWinStyle.NormalNoFocus))
+                            hwnd = Shell(ziel, IIf((flags And wfAktiviereModul) <> 0, AppWinStyle.NormalFocus, AppWinStyle.NormalNoFocus))
                             WriteLogFile("shell exec " & hwnd.ToString("#0") & " " & ziel)
                             ' Gives the started program time to register its handle, then retries
                             ' one level deeper. The depth limit bounds repeated starts.
@@ -317,7 +317,7 @@ Try_Again:
                         End Try
                     End If
                 Else
-                    If (flags And 2) <> 0 Then
+                    If (flags And wfMussOffenSein) <> 0 Then
                         ' externes programm auch nicht starten
                     End If
                 End If

@@ -716,11 +716,11 @@ Public Class KonsultationEintragen
                                 ' ambiguous match (-1) or no patient (0) skips these commands.
                                 If vPatNr > 0 Then
                                     Threading.Thread.Sleep(200)
-                                    SendeBefehl(globalMainForm, "WZIM", "ADD " & vPatNr.ToString("#0"), 5, 0)
+                                    SendeBefehl(globalMainForm, "WZIM", "ADD " & vPatNr.ToString("#0"), wfOeffneModul Or wfAktiviereModul, 0)
                                     Threading.Thread.Sleep(200)
-                                    SendeBefehl(globalMainForm, "KART", "ECRDSEEK " & vPatNr.ToString("#0"), 5, 0)
+                                    SendeBefehl(globalMainForm, "KART", "ECRDSEEK " & vPatNr.ToString("#0"), wfOeffneModul Or wfAktiviereModul, 0)
                                     Threading.Thread.Sleep(200)
-                                    SendeBefehl(globalMainForm, "MAIN", "REFRESH", 0, 0)
+                                    SendeBefehl(globalMainForm, "MAIN", "REFRESH", wfNormal, 0)
                                 End If
                             End If
                         End If

@@ -235,15 +235,15 @@ Public Class Misc
                                         If newPat > 0 Then
                                             Threading.Thread.Sleep(500)
                                             If WZFlag Then
-                                                SendeBefehl(globalMainForm, "WZIM", "ADD " & newPat.ToString("#0"), 5, 0)
+                                                SendeBefehl(globalMainForm, "WZIM", "ADD " & newPat.ToString("#0"), wfOeffneModul Or wfAktiviereModul, 0)
                                                 Threading.Thread.Sleep(500)
                                             End If
                                             If KAFlag Then
-                                                SendeBefehl(globalMainForm, "KART", "ECRDSEEK " & newPat.ToString("#0"), 5, 0)
+                                                SendeBefehl(globalMainForm, "KART", "ECRDSEEK " & newPat.ToString("#0"), wfOeffneModul Or wfAktiviereModul, 0)
                                                 Threading.Thread.Sleep(500)
                                             End If
                                             If BHFlag Then
-                                                SendeBefehl(globalMainForm, "BEHA", "ECRDSEEK " & newPat.ToString("#0"), 5, 0)
+                                                SendeBefehl(globalMainForm, "BEHA", "ECRDSEEK " & newPat.ToString("#0"), wfOeffneModul Or wfAktiviereModul, 0)
                                                 Threading.Thread.Sleep(500)
                                             End If
                                         End If
