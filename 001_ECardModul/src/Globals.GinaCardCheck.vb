@@ -30,7 +30,6 @@ Partial Module Globals
 
                     Dim client As HttpClient
                     Dim retResponseMessage As HttpResponseMessage
-                    Dim retString As String
                     Dim entry As ReaderEntry
 
                     readerId = row.Item("readerid").ToString
@@ -59,7 +58,7 @@ Partial Module Globals
 
                                 'Send Marker to GINA
                                 client = New HttpClient
-                                Dim URI As String = "{ ""vpnr"" : """ & globalVPNr & """ }"
+                                Dim requestBody As String = "{ ""vpnr"" : """ & globalVPNr & """ }"
                                 Dim ginaUrl As String = "https://" & entry.ip & "/lanccr/v1/" & readerId & "/status"
                                 ' GINO devices use a different path that carries no reader id, and
                                 ' the vpnr body stays the same.
@@ -68,10 +67,9 @@ Partial Module Globals
                                 End If
                                 Dim strResponseMessage As String = ""
                                 WriteLogFile("send " & ginaUrl)
-                                retResponseMessage = Await client.PostAsync(ginaUrl, New StringContent(URI, Encoding.UTF8, "application/json"))
+                                retResponseMessage = Await client.PostAsync(ginaUrl, New StringContent(requestBody, Encoding.UTF8, "application/json"))
                                 If IsObject(retResponseMessage) Then
-                                    retString = Await retResponseMessage.Content.ReadAsStringAsync()
-                                    strResponseMessage = retString
+                                    strResponseMessage = Await retResponseMessage.Content.ReadAsStringAsync()
                                     WriteLogFile("got " & strResponseMessage)
                                     If Not String.IsNullOrWhiteSpace(strResponseMessage) Then
                                         retBaseCard = New BaseCard(strResponseMessage)
@@ -98,13 +96,12 @@ Partial Module Globals
                             retBaseCard = Nothing
 
                             client = New HttpClient
-                            Dim URI As String = "{ ""vpnr"" : """ & globalVPNr & """ }"
+                            Dim requestBody As String = "{ ""vpnr"" : """ & globalVPNr & """ }"
                             Dim ginaUrl As String = "https://" & ginaHostIPAddress & "/lanccr/v1/" & readerId & "/status"
                             Dim strResponseMessage As String = ""
-                            retResponseMessage = Await client.PostAsync(ginaUrl, New StringContent(URI, Encoding.UTF8, "application/json"))
+                            retResponseMessage = Await client.PostAsync(ginaUrl, New StringContent(requestBody, Encoding.UTF8, "application/json"))
                             If IsObject(retResponseMessage) Then
-                                retString = Await retResponseMessage.Content.ReadAsStringAsync()
-                                strResponseMessage = retString
+                                strResponseMessage = Await retResponseMessage.Content.ReadAsStringAsync()
                                 If Not String.IsNullOrWhiteSpace(strResponseMessage) Then
                                     retBaseCard = New BaseCard(strResponseMessage)
                                 End If

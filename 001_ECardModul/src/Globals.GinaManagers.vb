@@ -329,7 +329,7 @@ Partial Module Globals
             Dim nextGinaBoxAdresse As String = ReadGlobalSetup("GinaBoxAdresse")
             Dim nexthttps As Boolean
 
-            nexthttps = CBool(IIf(Val(ReadGlobalSetup("GinaBoxHTTPS")) > 0, True, False))
+            nexthttps = Val(ReadGlobalSetup("GinaBoxHTTPS")) > 0
 
             nexthttps = True
 

@@ -202,8 +202,7 @@ Partial Module Globals
                 ' A cancelled prescription is stored with codes 'RS' and its cancellation date as
                 ' bearbeitungsdatum. Otherwise the codes are 'RZ' and the issue date is used.
                 If String.IsNullOrWhiteSpace(rezept.storniert) = False AndAlso String.IsNullOrWhiteSpace(rezept.storniertAm) = False Then
-                    Dim dStorn As DateTime = New DateTime(Integer.Parse(Right(rezept.storniertAm, 4)), Integer.Parse(Mid(rezept.storniertAm, 3, 2)), Integer.Parse(Left(rezept.storniertAm, 2)))
-                    dEintrag = dStorn
+                    dEintrag = New DateTime(Integer.Parse(Right(rezept.storniertAm, 4)), Integer.Parse(Mid(rezept.storniertAm, 3, 2)), Integer.Parse(Left(rezept.storniertAm, 2)))
                     ' Only 14 of the 27 columns are placeholders. The others are literals here, so
                     ' the parameter list below has 14 entries.
                     sQuery = "INSERT INTO konsultation " &
@@ -287,10 +286,9 @@ Partial Module Globals
     ''' logged.
     ''' </summary>
     Public Sub RezeptDrucken(ByRef rezept As eRezeptVerordner)
-        Dim sTemp As DateTime = DateTime.Now()
         ' rezId must not be Nothing, because this line runs outside the Try. Example name: rezId
         ' "ab12" gives "Rezept-AB12-" followed by a yyyyMMddHHmmss stamp and ".pdf".
-        Dim sFilename As String = globalTempDirectory & "\Rezept-" & rezept.rezId.ToUpper() & "-" & sTemp.ToString("yyyyMMddHHmmss") & ".pdf"
+        Dim sFilename As String = globalTempDirectory & "\Rezept-" & rezept.rezId.ToUpper() & "-" & DateTime.Now.ToString("yyyyMMddHHmmss") & ".pdf"
 
         Try
             ' FileMode.CreateNew below throws if the file exists, which can happen with a second

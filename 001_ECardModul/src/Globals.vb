@@ -149,8 +149,7 @@ Partial Module Globals
         ' Passing Nothing to WritePrivateProfileString deletes the key, so writing "" removes the
         ' entry rather than storing an empty value.
         If content = "" Then
-            Dim n1 As String = Nothing
-            r = WritePrivateProfileString(section, key, n1, fn)
+            r = WritePrivateProfileString(section, key, Nothing, fn)
         Else
             r = WritePrivateProfileString(section, key, content, fn)
         End If

@@ -253,10 +253,8 @@ Public Class Misc
                                         Dim DialogId As String = SearchOpenOnlineDialog()
                                         If DialogId = "" Then
 
-                                            Dim prCard As BaseCard = Nothing
                                             If globalOCard.ContainsKey(actBaseCard.cin) Then
-                                                prCard = globalOCard(actBaseCard.cin)
-                                                actBaseCard = prCard
+                                                actBaseCard = globalOCard(actBaseCard.cin)
                                             Else
                                                 Dim PIN As String = ""
 
