@@ -324,7 +324,7 @@ Partial Module Globals
     ''' </summary>
     Public Sub SchliesseDialoge()
         Dim sSQL As String
-        Dim olecmu As OleDb.OleDbCommand = Nothing
+        Dim cmd As OleDb.OleDbCommand = Nothing
 
 
         ' Each pass re-reads the open sessions. The loop ends on the first pass that finds none,
@@ -354,9 +354,9 @@ Partial Module Globals
                         ' A failed update leaves the row open, so the next pass selects it and
                         ' tries to close it again.
                         sSQL = "UPDATE dialoge SET performing='closed', geschlossen=Now() WHERE dialogid= ?"
-                        olecmu = New OleDb.OleDbCommand(sSQL, globalTempDB)
-                        olecmu.Parameters.Add(New OleDb.OleDbParameter("?", dialogid))
-                        With olecmu
+                        cmd = New OleDb.OleDbCommand(sSQL, globalTempDB)
+                        cmd.Parameters.Add(New OleDb.OleDbParameter("?", dialogid))
+                        With cmd
                             Try
                                 WriteLogFile("sql " & sSQL, System.Reflection.MethodBase.GetCurrentMethod.Name, "N:\Devel\ECardModule\ECardModule\WindowsApplication1\WindowsApplication1\Globals.vb", 2915)
                                 .ExecuteNonQuery()
@@ -366,7 +366,7 @@ Partial Module Globals
                             End Try
                             .Dispose()
                         End With
-                        olecmu = Nothing
+                        cmd = Nothing
 
                     End If
 
@@ -389,10 +389,10 @@ Partial Module Globals
         dDate = dDate.AddDays(-14)
 
         sSQL = "DELETE   FROM dialoge WHERE datum<?"
-        olecmu = New OleDb.OleDbCommand(sSQL, globalTempDB)
-        olecmu.Parameters.Add(New OleDb.OleDbParameter("?", dDate))
+        cmd = New OleDb.OleDbCommand(sSQL, globalTempDB)
+        cmd.Parameters.Add(New OleDb.OleDbParameter("?", dDate))
 
-        With olecmu
+        With cmd
             Try
                 WriteLogFile("sql " & sSQL, System.Reflection.MethodBase.GetCurrentMethod.Name, "N:\Devel\ECardModule\ECardModule\WindowsApplication1\WindowsApplication1\Globals.vb", 2940)
                 .ExecuteNonQuery()
@@ -402,7 +402,7 @@ Partial Module Globals
             End Try
             .Dispose()
         End With
-        olecmu = Nothing
+        cmd = Nothing
 
     End Sub
 

@@ -313,9 +313,9 @@ myEndeFetch:
             Dim myLapos As Integer
             Dim hasDifferentKassen As DataSet
             Dim myResponse As Integer
-            Dim copattn As Integer
-            Dim copattv As Integer
-            Dim copattd As Integer
+            Dim monat As Integer
+            Dim jahr As Integer
+            Dim tag As Integer
             Dim mykeys As Dictionary(Of Integer, String).KeyCollection
             mykeys = versbehadata.Keys
             myPnr = mykeys(schritt)
@@ -325,19 +325,19 @@ myEndeFetch:
             myPluscheck = versbehadata(myPnr)
             WriteLogFile("pat u. tag: " & schritt.ToString("#0") & "=" & myPnr.ToString("#0") & " " & versbehadata(myPnr))
             Threading.Thread.Sleep(20)
-            copattn = 0
-            copattv = 0
-            copattd = 0
+            monat = 0
+            jahr = 0
+            tag = 0
             ' The first eight characters are read as ddMMyyyy, so "07032024" gives 7, 3 and 2024.
             ' A part that does not parse stays 0.
-            Integer.TryParse(myPluscheck.Substring(0, 2), copattd)
-            Integer.TryParse(myPluscheck.Substring(2, 2), copattn)
-            Integer.TryParse(myPluscheck.Substring(4, 4), copattv)
+            Integer.TryParse(myPluscheck.Substring(0, 2), tag)
+            Integer.TryParse(myPluscheck.Substring(2, 2), monat)
+            Integer.TryParse(myPluscheck.Substring(4, 4), jahr)
             mySql = ""
             mySql = mySql & "SELECT *"
             mySql = mySql & "  FROM behandlungen"
             mySql = mySql & " WHERE patnr=" & myPnr.ToString("#0")
-            mySql = mySql & "   AND datum=Dateserial(" & copattv.ToString("#0") & "," & copattn.ToString("#0") & "," & copattd.ToString("#0") & ")"
+            mySql = mySql & "   AND datum=Dateserial(" & jahr.ToString("#0") & "," & monat.ToString("#0") & "," & tag.ToString("#0") & ")"
             mySql = mySql & "   AND leistungnr>0"
             mySql = mySql & "   AND (leistungnr<100 OR leistungnr IN (9962, 9965, 9972, 9982, 9992))"
             mySql = mySql & "   AND leistungsart IN (0,3)"
@@ -373,10 +373,10 @@ myEndeFetch:
             If NumberOfRecords(hasDifferentKassen) > 0 Then
                 Dim DisText As String = ""
                 ' Takes the name between the first and last ':', e.g. "Anna Muster".
-                Dim Copatn As String = versbehadata(myPnr).Substring(1 + versbehadata(myPnr).IndexOf(":"), versbehadata(myPnr).LastIndexOf(":") - versbehadata(myPnr).IndexOf(":") - 1)
+                Dim patName As String = versbehadata(myPnr).Substring(1 + versbehadata(myPnr).IndexOf(":"), versbehadata(myPnr).LastIndexOf(":") - versbehadata(myPnr).IndexOf(":") - 1)
                 ' The date is shown without leading zeros, e.g. 7.3.2024.
-                Dim ChangeAtDate As String = copattd.ToString("#0") & "." & copattn.ToString("#0") & "." & copattv.ToString("#0")
-                DisText = DisText & "Es sind Kassenleistungen am " & ChangeAtDate & " bei " & myPnr.ToString("#0") & " " & Copatn & " vorhanden, die bei anderen "
+                Dim ChangeAtDate As String = tag.ToString("#0") & "." & monat.ToString("#0") & "." & jahr.ToString("#0")
+                DisText = DisText & "Es sind Kassenleistungen am " & ChangeAtDate & " bei " & myPnr.ToString("#0") & " " & patName & " vorhanden, die bei anderen "
                 DisText = DisText & "Kassen abgerechnet werden, als durch die Konsultation bewilligt wird!" & vbCrLf & vbCrLf
                 DisText = DisText & "Sollen diese Kassenleistungen auf die Kasse der Konsultation geändert werden?"
                 ' Yes moves this patient's treatments, No leaves them and goes on to the next
@@ -412,11 +412,11 @@ myEndeFetch:
                             ' the treatment date is the one in force. If no row qualifies, the
                             ' treatment is left unchanged.
                             mySql = mySql & " ORDER BY giltab DESC"
-                            Dim kasstrife As DataSet
-                            kasstrife = Nothing
-                            kasstrife = OpenRecordset(globalTempDB, mySql, 0)
-                            If NumberOfRecords(kasstrife) > 0 Then
-                                For Each hasdr2 As DataRow In kasstrife.Tables(0).Rows
+                            Dim tarife As DataSet
+                            tarife = Nothing
+                            tarife = OpenRecordset(globalTempDB, mySql, 0)
+                            If NumberOfRecords(tarife) > 0 Then
+                                For Each hasdr2 As DataRow In tarife.Tables(0).Rows
                                     If CDate(hasdr2("giltab")) <= mydatum Then
                                         mykassenpr = CDbl(hasdr2("kassepreis"))
                                         myprivatpr = CDbl(hasdr2("privatpreis"))
@@ -426,7 +426,7 @@ myEndeFetch:
                                     End If
                                 Next
                             End If
-                            CloseRecordset(kasstrife)
+                            CloseRecordset(tarife)
 
                             If myFoundTarif Then
                                 Dim myGesampr As Double
@@ -450,28 +450,28 @@ myEndeFetch:
                                 ' Each treatment is updated in its own transaction. A failure
                                 ' rolls back only that row, and the loop goes on with the next
                                 ' one.
-                                Dim bea As OleDbTransaction = Nothing
+                                Dim trans As OleDbTransaction = Nothing
                                 Try
                                     OpenDB(globalTempDB)
-                                    bea = globalTempDB.BeginTransaction()
-                                    Dim cmda As New OleDbCommand(mySql, globalTempDB, bea)
+                                    trans = globalTempDB.BeginTransaction()
+                                    Dim cmda As New OleDbCommand(mySql, globalTempDB, trans)
                                     WriteLogFile("sql " & mySql)
                                     cmda.ExecuteNonQuery()
                                     cmda.Dispose()
-                                    bea.Commit()
-                                    bea.Dispose()
-                                    bea = Nothing
+                                    trans.Commit()
+                                    trans.Dispose()
+                                    trans = Nothing
 
                                 Catch ex As Exception
                                     DumpStack(ex)
                                     WriteLogFile("sql error:" & mySql)
                                     Try
-                                        bea.Rollback()
+                                        trans.Rollback()
                                     Catch ex1 As Exception
                                         DumpStack(ex1)
                                     End Try
-                                    If bea IsNot Nothing Then bea.Dispose()
-                                    bea = Nothing
+                                    If trans IsNot Nothing Then trans.Dispose()
+                                    trans = Nothing
                                 End Try
                             End If
                         End If
@@ -524,34 +524,34 @@ myEndeFetch:
         Call CloseRecordset(patienten_tabelle)
         If replaceNames = True Then
             Call WriteLogFile("Druckname check " & oldvor & "," & oldnam & " zu " & vers.druckVorname & "," & vers.druckNachname)
-            Dim ear2 As OleDbTransaction = Nothing
+            Dim trans As OleDbTransaction = Nothing
             Try
                 ' OLE DB binds "?" by position, so the parameters must be added as last name,
                 ' first name, patient number.
                 mySql = "UPDATE patienten SET patientnachname=?, patientvorname=? WHERE patnr=?"
                 OpenDB(globalTempDB)
-                ear2 = globalTempDB.BeginTransaction()
-                Dim ModCmd As New OleDbCommand(mySql, globalTempDB, ear2)
+                trans = globalTempDB.BeginTransaction()
+                Dim ModCmd As New OleDbCommand(mySql, globalTempDB, trans)
                 ModCmd.Parameters.AddWithValue("?", vers.druckNachname)
                 ModCmd.Parameters.AddWithValue("?", vers.druckVorname)
                 ModCmd.Parameters.AddWithValue("?", versn)
                 WriteLogFile("sql " & mySql)
                 ModCmd.ExecuteNonQuery()
                 ModCmd.Dispose()
-                ear2.Commit()
-                ear2.Dispose()
-                ear2 = Nothing
+                trans.Commit()
+                trans.Dispose()
+                trans = Nothing
 
             Catch ex As Exception
                 DumpStack(ex)
                 WriteLogFile("sql:" & mySql)
                 Try
-                    ear2.Rollback()
+                    trans.Rollback()
                 Catch ex1 As Exception
                     DumpStack(ex1)
                 End Try
-                If ear2 IsNot Nothing Then ear2.Dispose()
-                ear2 = Nothing
+                If trans IsNot Nothing Then trans.Dispose()
+                trans = Nothing
             End Try
             ' Written even when the update failed.
             Call WriteLogFile("ren: " & versn.ToString("#0") & vers.vorname & "," & vers.nachname & " ersetzt " & oldvor & "," & oldnam)
