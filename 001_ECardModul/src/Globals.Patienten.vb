@@ -60,12 +60,12 @@ Partial Module Globals
         Dim sonderscheintyp As Integer = 0
         ' Nothing leaves this at year 1. The year > 1900 checks below treat that as no stored
         ' date.
-        Dim ablaufdatum As DateTime = Nothing
+        Dim abgabedatum As DateTime = Nothing
         sql = "SELECT abgabeam,scheintyp,sonderscheintyp FROM patienten WHERE patnr=" & patnr.ToString("#0")
         tds = OpenRecordset(globalTempDB, sql, 0)
         If (NumberOfRecords(tds) = 1) Then
             If (IsObject(tds.Tables(0).Rows(0)(0))) Then
-                ablaufdatum = CDate(tds.Tables(0).Rows(0)(0))
+                abgabedatum = CDate(tds.Tables(0).Rows(0)(0))
             End If
             If (IsObject(tds.Tables(0).Rows(0)(1))) Then
                 scheintyp = CInt(tds.Tables(0).Rows(0)(1))
@@ -79,29 +79,29 @@ Partial Module Globals
         ' abrechnungsPeriode holds the year in chars 1-4 and a month in chars 5-6. With a trailing
         ' "Q", chars 5-6 are a quarter number instead, turned into its first month: quarter 3
         ' gives 1 + 2 * 3 = 7.
-        Dim abcode As Integer = Integer.Parse(Microsoft.VisualBasic.Left(kons.konsultationsBeleg.abrechnungsPeriode, 4))
-        Dim abquartal As Integer = Integer.Parse(Microsoft.VisualBasic.Mid(kons.konsultationsBeleg.abrechnungsPeriode, 5, 2))
+        Dim abjahr As Integer = Integer.Parse(Microsoft.VisualBasic.Left(kons.konsultationsBeleg.abrechnungsPeriode, 4))
+        Dim abmonat As Integer = Integer.Parse(Microsoft.VisualBasic.Mid(kons.konsultationsBeleg.abrechnungsPeriode, 5, 2))
         If (Microsoft.VisualBasic.Right(kons.konsultationsBeleg.abrechnungsPeriode, 1) = "Q") Then
-            abquartal = 1 + ((abquartal - 1) * 3)
+            abmonat = 1 + ((abmonat - 1) * 3)
         End If
 
         Dim bhdatum As String = kons.konsultationsBeleg.behandlungsDatum
         ' behandlungsDatum is read as DDMMYYYY: day from chars 1-2, month from 3-4, year from 5-8.
         Dim bhabDatum As New DateTime(Integer.Parse(Microsoft.VisualBasic.Mid(bhdatum, 5, 4)), Integer.Parse(Microsoft.VisualBasic.Mid(bhdatum, 3, 2)), Integer.Parse(Microsoft.VisualBasic.Left(bhdatum, 2)))
 
-        WriteLogFile("behandlungsdatum=" & bhdatum & " abgabedatum=" & ablaufdatum.ToLongDateString() & " bhdatum=" & bhabDatum.ToLongDateString() & " abjahr=" & abcode & " abmonat=" & abquartal)
+        WriteLogFile("behandlungsdatum=" & bhdatum & " abgabedatum=" & abgabedatum.ToLongDateString() & " bhdatum=" & bhabDatum.ToLongDateString() & " abjahr=" & abjahr & " abmonat=" & abmonat)
 
         ' Months are compared as year * 100 + month. A stored date is kept only if it lies in or
         ' after the billing month and is not later than the treatment date. Otherwise the
         ' treatment date replaces it.
-        If (DateAndTime.Year(ablaufdatum) > 1900) Then
-            If (ablaufdatum.Year * 100 + ablaufdatum.Month >= abcode * 100 + abquartal) Then
-                If (bhabDatum < ablaufdatum) Then ablaufdatum = bhabDatum
+        If (DateAndTime.Year(abgabedatum) > 1900) Then
+            If (abgabedatum.Year * 100 + abgabedatum.Month >= abjahr * 100 + abmonat) Then
+                If (bhabDatum < abgabedatum) Then abgabedatum = bhabDatum
             Else
-                ablaufdatum = bhabDatum
+                abgabedatum = bhabDatum
             End If
         Else
-            ablaufdatum = bhabDatum
+            abgabedatum = bhabDatum
         End If
 
 
@@ -123,9 +123,9 @@ Partial Module Globals
                 cmd.ExecuteNonQuery()
                 cmd.Dispose()
 
-                If (DateAndTime.Year(ablaufdatum) > 1900) Then
+                If (DateAndTime.Year(abgabedatum) > 1900) Then
                     ' Access date literals are read month first (#M/D/YYYY#), whatever the locale.
-                    sql = "UPDATE patienten SET abgabeam=#" & ablaufdatum.Month.ToString("#0") & "/" & ablaufdatum.Day.ToString("#0") & "/" & ablaufdatum.Year.ToString("#0") & "# WHERE patnr=" & patnr.ToString("#0")
+                    sql = "UPDATE patienten SET abgabeam=#" & abgabedatum.Month.ToString("#0") & "/" & abgabedatum.Day.ToString("#0") & "/" & abgabedatum.Year.ToString("#0") & "# WHERE patnr=" & patnr.ToString("#0")
                     cmd = New OleDb.OleDbCommand(sql, globalTempDB, abtrans)
                     WriteLogFile("sql " & sql)
                     cmd.ExecuteNonQuery()
