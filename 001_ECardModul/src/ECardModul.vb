@@ -35,16 +35,16 @@ Public Class ECardModul
     End Sub
     Public Function VerarbeiteLokalenBefehl(sender As String, kommando As String) As Integer Implements ID2MainFormInterface.VerarbeiteLokalenBefehl
         Dim rc As Integer = 0
-        Dim myName As String = ""
+        Dim befehl As String = ""
         Dim oParam As String = ""
         Dim oDate As DateTime
         Static myId As Integer = 0
-        HoleToken(kommando, myName, oParam)
-        WriteLogFile("verarbeitelokalenbefehl " & kommando & "," & myName & "," & oParam, "VerarbeiteLokalenBefehl", "N:\Devel\ECardModule\ECardModule\WindowsApplication1\WindowsApplication1\ECardModul.vb", 94)
+        HoleToken(kommando, befehl, oParam)
+        WriteLogFile("verarbeitelokalenbefehl " & kommando & "," & befehl & "," & oParam, "VerarbeiteLokalenBefehl", "N:\Devel\ECardModule\ECardModule\WindowsApplication1\WindowsApplication1\ECardModul.vb", 94)
 
         ' Command words are compared case-insensitively. Unknown words are ignored, and rc is 0 on
         ' every path.
-        Select Case UCase(myName)
+        Select Case UCase(befehl)
             ' The flag is set before Close so that Form1_FormClosing skips the confirmation
             ' question. End then stops the process even if Close or Exit return.
             Case "TERMINATE", "UPDATE"
@@ -164,7 +164,7 @@ Public Class ECardModul
         Dim ordiid As String = ""
         Dim taetid As String = ""
         Dim facgebietID As String = ""
-        Dim mfId As String = ""
+        Dim leserId As String = ""
         Dim matchFound As Boolean = False
         Dim keineDialoge As Boolean
         Dim dialogOnline As Boolean
@@ -200,7 +200,7 @@ Public Class ECardModul
                 ordiid = row("ordinationid").ToString
                 taetid = row("taetigkeitid").ToString
                 facgebietID = row("fachgebietid").ToString
-                mfId = row("readerid").ToString
+                leserId = row("readerid").ToString
                 Try
                     For Each prop In ginaBaseManager.checkStatus(dialogid)
                         WriteLogFile("prop(" & dialogid & "): " & prop.key & "=" & prop.value, "PruefeDialogeTimer_Tick", "N:\Devel\ECardModule\ECardModule\WindowsApplication1\WindowsApplication1\ECardModul.vb", 249)
@@ -251,7 +251,7 @@ Public Class ECardModul
                         frmK.MeineOrdiId = ordiid
                         frmK.MeineTaetigkeitId = taetid
                         frmK.MeinFachgebietId = facgebietID
-                        frmK.MeinKartenLeser = mfId
+                        frmK.MeinKartenLeser = leserId
                         ListOfKonsultationEintragen.Add(frmK)
                         frmK.Show()
                         frmK.BringToFront()

@@ -439,12 +439,12 @@ Public Class KonsultationEintragen
         If ginaUseCRS AndAlso globalCRSIpMaps.Count > 0 AndAlso globalCRSIpMaps.ContainsKey(MeinKartenLeser) Then
             WriteLogFile("globalCRSIpMaps " & MeinKartenLeser)
 
-            Dim vLeaser As ReaderEntry = globalCRSIpMaps(MeinKartenLeser)
+            Dim vLeser As ReaderEntry = globalCRSIpMaps(MeinKartenLeser)
             ' A reader mapped to Nothing gets no status request, and the cached card is used as it
             ' is.
-            If vLeaser Is Nothing Then
+            If vLeser Is Nothing Then
             Else
-                WriteLogFile("globalCRSIpMaps check " & vLeaser.ToString)
+                WriteLogFile("globalCRSIpMaps check " & vLeser.ToString)
                 Dim vRequest As String = Nothing
 
                 Dim vHttpClient As New System.Net.Http.HttpClient
@@ -458,10 +458,10 @@ Public Class KonsultationEintragen
                         vRequest = "{ ""vpnr"":""" & globalVPNr & """ }"
                     End If
 
-                    Dim vUrlToSend As String = "https://" & vLeaser.ip & "/lanccr/v1/" & MeinKartenLeser & "/status"
+                    Dim vUrlToSend As String = "https://" & vLeser.ip & "/lanccr/v1/" & MeinKartenLeser & "/status"
                     ' GINO readers use their own status path without the reader name in it.
-                    If vLeaser.type = "GINO" Then
-                        vUrlToSend = "https://" & vLeaser.ip & "/gino/v2/status"
+                    If vLeser.type = "GINO" Then
+                        vUrlToSend = "https://" & vLeser.ip & "/gino/v2/status"
                     End If
                     WriteLogFile("send " & vUrlToSend & " " & vRequest)
                     vResponse = Await vHttpClient.PostAsync(vUrlToSend, New System.Net.Http.StringContent(vRequest, System.Text.Encoding.UTF8, "application/json"))
@@ -589,7 +589,7 @@ Public Class KonsultationEintragen
                                 vAngSvnr = vAngehoeriger.svNummer
                                 vJahr = 0
 
-                                Dim vScheinNr As Integer
+                                Dim vKassenNr As Integer
                                 Dim vSvtName As String
 
                                 'Geburtsdatum Versicherter
@@ -677,9 +677,9 @@ Public Class KonsultationEintragen
 
                                 ' The value passed to KonsultationSpeichern is whatever the Schein
                                 ' data step leaves in this variable.
-                                vScheinNr = 0
-                                PatientenScheinDatenAktualisieren(vPatNr, vKonsu, vScheinNr)
-                                KonsultationSpeichern(vPatNr, vScheinNr, vKonsu)
+                                vKassenNr = 0
+                                PatientenScheinDatenAktualisieren(vPatNr, vKonsu, vKassenNr)
+                                KonsultationSpeichern(vPatNr, vKassenNr, vKonsu)
 
                                 'Anzeige
                                 vSvtName = vKonsu.konsultationsBeleg.leistungsSvtCode
@@ -755,10 +755,10 @@ Public Class KonsultationEintragen
         If ginaUseCRS AndAlso globalCRSIpMaps.Count > 0 AndAlso globalCRSIpMaps.ContainsKey(MeinKartenLeser) Then
             WriteLogFile("globalCRSIpMaps " & MeinKartenLeser)
 
-            Dim vLeaser As ReaderEntry = globalCRSIpMaps(MeinKartenLeser)
-            If vLeaser Is Nothing Then
+            Dim vLeser As ReaderEntry = globalCRSIpMaps(MeinKartenLeser)
+            If vLeser Is Nothing Then
             Else
-                WriteLogFile("globalCRSIpMaps check " & vLeaser.ToString)
+                WriteLogFile("globalCRSIpMaps check " & vLeser.ToString)
                 Dim vRequest As String = Nothing
 
                 ' Create a request using a URL that can receive a post.   
@@ -771,9 +771,9 @@ Public Class KonsultationEintragen
                         vRequest = "{ ""vpnr"":""" & globalVPNr & """ }"
                     End If
 
-                    Dim vUrlToSend As String = "https://" & vLeaser.ip & "/lanccr/v1/" & MeinKartenLeser & "/status"
-                    If vLeaser.type = "GINO" Then
-                        vUrlToSend = "https://" & vLeaser.ip & "/gino/v2/status"
+                    Dim vUrlToSend As String = "https://" & vLeser.ip & "/lanccr/v1/" & MeinKartenLeser & "/status"
+                    If vLeser.type = "GINO" Then
+                        vUrlToSend = "https://" & vLeser.ip & "/gino/v2/status"
                     End If
                     WriteLogFile("send " & vUrlToSend & " " & vRequest)
                     vResponse = Await vHttpClient.PostAsync(vUrlToSend, New System.Net.Http.StringContent(vRequest, System.Text.Encoding.UTF8, "application/json"))
