@@ -31,6 +31,13 @@ Public Class RezeptTests
         Using fenster As New ERezeptAusstellen With {.PatNr = patnr, .MeineDialogId = dialogId, .MeineOrdiId = "ORD-1", .Fachgebiet = "21", .CardToken = ecard.cardToken}
             fenster.Show()
             Assert.Equal("Sabine, Huber, 2345050791, 0", Feld(fenster, "PatientInfoLabel").Text)
+            ' More than 20 hits: the "++++" row after the 21st is no drug, so adding it adds nothing.
+            Feld(fenster, "MedSucheText").Text = "ibu"
+            Klick(fenster, "MedSuchenButten")
+            Feld(fenster, "MedikamenteListBox").SelectedIndex = 21
+            Assert.Equal("++++", Feld(fenster, "MedikamenteListBox").Text)
+            Klick(fenster, "HinzufuegenButton")
+            Assert.Empty(CType(Feld(fenster, "VerordnungenListView"), ListView).Items)
             Feld(fenster, "MedSucheText").Text = "aspirin"
             Klick(fenster, "MedSuchenButten")
             Assert.Equal("ASPIRIN 500MG TABL | ST | 20 | 3310001", Feld(fenster, "MedikamenteListBox").Text)
